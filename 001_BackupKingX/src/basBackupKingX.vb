@@ -49,6 +49,21 @@ Module basBackupKingX
     ''' </summary>
     Public BINDUSB As Boolean = True
     Public DataStorVer As Boolean = True
+    Public ProgramExit As Boolean
+    Public FirstRun As Boolean
+    Public IsRegister As Boolean
+    Public UserName As String = ""
+    Public SoftName As String = "BackupKingX"
+    Public SoftNameCht As String = "BackupKingX"
+    Public AlraLixUI As Boolean = False
+    Public AlraLixVer As Boolean = False
+    Public HotKeyID() As Integer = {1}
+    ''' <summary>
+    ''' The hot key's virtual key; it is pressed with Ctrl+Alt.
+    ''' </summary>
+    Public HotFx() As Integer = {0}
+    Public Const WM_PreInstance As Integer = &H400 + 101
+    Public Const WM_RefreshSysIcon As Integer = &H400 + 102
 
     <DllImport("kernel32", EntryPoint:="GetVolumeInformationA", ExactSpelling:=True, SetLastError:=True, CharSet:=CharSet.Ansi)> _
     Private Function GetVolumeInformation(ByVal lpRootPathName As String, ByVal lpVolumeNameBuffer As String, ByVal nVolumeNameSize As Integer, ByRef lpVolumeSerialNumber As Long, ByVal lpMaximumComponentLength As Integer, ByVal lpFileSystemFlags As Integer, ByVal lpFileSystemNameBuffer As String, ByVal nFileSystemNameSize As Integer) As Integer
@@ -116,6 +131,42 @@ Module basBackupKingX
     'VB function "CallWindowProcA" replaced with CallWindowProc
     <DllImport("user32", EntryPoint:="CallWindowProcA", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
     Public Function CallWindowProc(ByVal lpPrevWndFunc As Integer, ByVal hwnd As Integer, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="FindWindowA", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function FindWindow(ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="SendMessageA", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function SendMessage(ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="SetForegroundWindow", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function SetForegroundWindow(ByVal hwnd As Integer) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="AnimateWindow", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function AnimateWindow(ByVal hwnd As Integer, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="GetSystemMenu", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function GetSystemMenu(ByVal hwnd As Integer, ByVal bRevert As Boolean) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="RemoveMenu", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function RemoveMenu(ByVal hMenu As Integer, ByVal nPosition As Integer, ByVal wFlags As Integer) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="AppendMenuA", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function AppendMenu(ByVal hMenu As Integer, ByVal wFlags As Integer, ByVal wIDNewItem As Integer, ByVal lpNewItem As String) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="GetKeyState", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function GetKeyState(ByVal nVirtKey As Integer) As Short
+    End Function
+    <DllImport("user32", EntryPoint:="RegisterHotKey", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function RegisterHotKey(ByVal hwnd As Integer, ByVal id As Integer, ByVal fsModifiers As Integer, ByVal vk As Integer) As Integer
+    End Function
+    <DllImport("user32", EntryPoint:="UnregisterHotKey", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function UnregisterHotKey(ByVal hwnd As Integer, ByVal id As Integer) As Integer
+    End Function
+    <DllImport("kernel32", EntryPoint:="CreateMailslotA", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function CreateMailslot(ByVal lpName As String, ByVal nMaxMessageSize As Integer, ByVal lReadTimeout As Integer, ByVal lpSecurityAttributes As IntPtr) As Integer
+    End Function
+    <DllImport("shell32", EntryPoint:="ShellExecuteA", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
+    Public Function ShellExecute(ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
     End Function
     '--API （其他）
     <DllImport("kernel32", EntryPoint:="GetPrivateProfileStringA", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True)> _
@@ -303,7 +354,7 @@ Module basBackupKingX
         GetDriveID = VolumeSerialNumber
     End Function
 
-    Public Sub MotoFileCopy(ByVal src As String, ByVal des As String, Optional ByVal Overwrite As Boolean = False)
+    Public Function MotoFileCopy(ByVal src As String, ByVal des As String, Optional ByVal Overwrite As Boolean = False) As Boolean
         Dim CpyI As Integer
         If System.IO.File.Exists(des) Then
             If Overwrite Then '--覆蓋則先刪除
@@ -311,7 +362,7 @@ Module basBackupKingX
             Else
                 ' If the target exists and Overwrite is False, the method returns without copying
                 ' and without any message.
-                Exit Sub
+                Exit Function
             End If
         End If
         Dim fInfo As New IO.FileInfo(src)
@@ -344,11 +395,13 @@ Module basBackupKingX
                 fd.Close()
             Catch ex As Exception
                 ShowCritical("自製複製檔案發生錯誤～")
+                Exit Function
             End Try
         Else
             IO.File.Copy(src, des, Overwrite)
         End If
-    End Sub
+        Return True
+    End Function
 
     Public Function CheckUSBDeviceExist() As Boolean
         ' On the Win9x platform the device check is skipped and always passes.
@@ -483,4 +536,93 @@ Module basBackupKingX
             Throw New Exception
         End Try
     End Sub
+    Public Sub ShowCritical(ByVal prompt As String, Optional ByVal title As String = "")
+        MessageBox.Show(prompt, IIf(title = "", Application.ProductName, title), MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    Public Sub ShowInformation(ByVal prompt As String, Optional ByVal title As String = "")
+        MessageBox.Show(prompt, IIf(title = "", Application.ProductName, title), MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' True when the user answers No.
+    ''' </summary>
+    Public Function ShowQuestion(ByVal prompt As String, Optional ByVal title As String = "") As Boolean
+        Return MessageBox.Show(prompt, IIf(title = "", Application.ProductName, title), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No
+    End Function
+
+    Public Sub UnhandledExceptionFilter(ByVal sender As Object, ByVal e As UnhandledExceptionEventArgs)
+        ShowCritical(e.ExceptionObject.ToString())
+    End Sub
+
+    Public Sub OverrideClrDialog(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
+        ShowCritical(e.Exception.Message & Environment.NewLine & e.Exception.StackTrace)
+    End Sub
+
+    ''' <summary>
+    ''' The caption is saved as Temp/MeCaption, where /RefreshSysIcon looks for the window.
+    ''' </summary>
+    Public Sub UpdateMainText(ByVal msg As String)
+        g_frmMain.Text = SoftName & " " & Application.ProductVersion & IIf(IsRegister, " - " & UserName, "") & IIf(msg <> "", " - " & msg, "")
+        SaveSetting(Application.ProductName, "Temp", "MeCaption", g_frmMain.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the commands 1001 (home page) and 1002 (mail to the author) that frmMain.WndProc handles.
+    ''' </summary>
+    Public Sub ChangeSysMenu(ByVal hWnd As Integer)
+        Dim sysMenuHandle As Integer = GetSystemMenu(hWnd, False)
+        AppendMenu(sysMenuHandle, &H800, 0, Nothing)
+        AppendMenu(sysMenuHandle, 0, 1001, "&Home Page")
+        AppendMenu(sysMenuHandle, 0, 1002, "&Email To Me!")
+    End Sub
+
+    Public Sub RegistryMyHotKey(ByVal hWnd As Integer, ByVal enable As Boolean)
+        Const MOD_ALT As Integer = 1, MOD_CONTROL As Integer = 2
+        If enable Then
+            RegisterHotKey(hWnd, HotKeyID(0), MOD_CONTROL Or MOD_ALT, HotFx(0))
+        Else
+            UnregisterHotKey(hWnd, HotKeyID(0))
+        End If
+    End Sub
+
+    Public Function GetEmbeddedResource(ByVal name As String) As Stream
+        Return Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream(name)
+    End Function
+
+    Public Sub MailToMe(ByVal subject As String, ByVal body As String)
+        ShellExecute(0, "open", "mailto:author@author-home.example?subject=" & Uri.EscapeDataString(subject) & "&body=" & Uri.EscapeDataString(body), Nothing, Nothing, 5)
+    End Sub
+
+    ''' <summary>
+    ''' No key scheme is known, so every key is refused.
+    ''' </summary>
+    Public Function CheckRegister(ByVal key As String) As Boolean
+        Return False
+    End Function
+
+    Public Function GetRegistryID() As String
+        Return CStr(GetDriveID(Path.GetPathRoot(Application.StartupPath)))
+    End Function
+
+    Public Enum eScheduleType
+        STSunday = 0
+        STMonday
+        STTuesday
+        STWednesday
+        STThursday
+        STFriday
+        STSaturday
+        STDaily = 7
+    End Enum
+
+    ''' <summary>
+    ''' FreqWeek + 1 is the number of weeks between two runs.
+    ''' </summary>
+    Public Enum eFreqWeek
+        FQOnce = 0
+        FQTwoWeeks
+        FQThreeWeeks
+        FQFourWeeks
+    End Enum
 End Module

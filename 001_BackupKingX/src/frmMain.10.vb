@@ -452,7 +452,7 @@ Partial Public Class frmMain
         frmA.ShowDialog(Me)
     End Sub
 
-    Private Sub mnuAboutTorlalioVB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAboutTorlalioVB.Click
+    Private Sub mnuAboutTorlalioVB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAboutDranoMex.Click
         Dim f As New frmAboutMe
         f.ShowDialog(Me)
     End Sub
@@ -631,7 +631,7 @@ Partial Public Class frmMain
         Process.Start("http://www.author-home.example/BackupKingX")
     End Sub
 
-    Private Sub mnuTorlalioHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTorlalioHome.Click
+    Private Sub mnuTorlalioHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMotoHome.Click
         Process.Start("http://www.author-home.example")
     End Sub
 #Region "ActionType"

@@ -205,7 +205,7 @@ Partial Public Class frmMain
         If Val(strIDX) <= 0 Then Return
         If Val(strIDX) > imax Then Return
         ' Entry N sits N places after mnuRegItemStart.
-        Dim mnu2del As MenuItem = mnuRegistryBackup.MenuItems.Item(mnuRegItemStart.Index + CDbl(strIDX))
+        Dim mnu2del As MenuItem = mnuRegistryBackup.MenuItems.Item(CInt(mnuRegItemStart.Index + CDbl(strIDX)))
         If mnu2del Is Nothing Then Return
 
         Dim r As cRegBackupItem

@@ -54,7 +54,7 @@ Partial Public Class frmMain
         Me.lvMain.ContextMenu = Me.cmnuLvMain
         Me.lvMain.Dock = CType(resources.GetObject("lvMain.Dock"), System.Windows.Forms.DockStyle)
         Me.lvMain.EmptyMsg = "You don't have any BackupItem."
-        Me.lvMain.EmptyMsgBrush = GalroRo.MListViewEx.eMsgBrush.Gradient
+        Me.lvMain.EmptyMsgBrush = GalroRo.MListViewEx.eMsgBrush.LinearGradientBrush
         Me.lvMain.EmptyMsgColor = System.Drawing.SystemColors.ControlText
         Me.lvMain.EmptyMsgFont = New System.Drawing.Font("Times New Roman", 26.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lvMain.Enabled = CBool(resources.GetObject("lvMain.Enabled"))

@@ -146,6 +146,10 @@ Partial Public Class frmMain
     Dim MouseDownItem, MouseUpItem As ListViewItem  '单击listview，用于单击自动执行
     Public g_SysIcon As Drawing.Icon
     ''' <summary>
+    ''' Counters kept between calls: a for tmrProtectRun_Tick, i and g for frmMain_VisibleChanged.
+    ''' </summary>
+    Dim a, i, g As Integer
+    ''' <summary>
     ''' This thread runs apart from the UI thread. Any work on it that touches controls on this form
     ''' must be marshalled back with Invoke or BeginInvoke.
     ''' </summary>

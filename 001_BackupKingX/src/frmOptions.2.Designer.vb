@@ -219,7 +219,7 @@ Partial Class frmOptions
         Me.txtRegDestination.ButtonImage = Nothing
         Me.txtRegDestination.Dock = CType(resources.GetObject("txtRegDestination.Dock"), System.Windows.Forms.DockStyle)
         Me.txtRegDestination.Enabled = CBool(resources.GetObject("txtRegDestination.Enabled"))
-        Me.txtRegDestination.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.FolderPath
+        Me.txtRegDestination.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.Folder
         Me.txtRegDestination.FilePath = ""
         Me.txtRegDestination.Font = CType(resources.GetObject("txtRegDestination.Font"), System.Drawing.Font)
         Me.txtRegDestination.ImeMode = CType(resources.GetObject("txtRegDestination.ImeMode"), System.Windows.Forms.ImeMode)
@@ -302,7 +302,7 @@ Partial Class frmOptions
         Me.txtLogFolder.ButtonImage = Nothing
         Me.txtLogFolder.Dock = CType(resources.GetObject("txtLogFolder.Dock"), System.Windows.Forms.DockStyle)
         Me.txtLogFolder.Enabled = CBool(resources.GetObject("txtLogFolder.Enabled"))
-        Me.txtLogFolder.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.FolderPath
+        Me.txtLogFolder.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.Folder
         Me.txtLogFolder.FilePath = ""
         Me.txtLogFolder.Font = CType(resources.GetObject("txtLogFolder.Font"), System.Drawing.Font)
         Me.txtLogFolder.ImeMode = CType(resources.GetObject("txtLogFolder.ImeMode"), System.Windows.Forms.ImeMode)
@@ -340,7 +340,7 @@ Partial Class frmOptions
         Me.txtRegFolder.ButtonImage = Nothing
         Me.txtRegFolder.Dock = CType(resources.GetObject("txtRegFolder.Dock"), System.Windows.Forms.DockStyle)
         Me.txtRegFolder.Enabled = CBool(resources.GetObject("txtRegFolder.Enabled"))
-        Me.txtRegFolder.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.FolderPath
+        Me.txtRegFolder.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.Folder
         Me.txtRegFolder.FilePath = ""
         Me.txtRegFolder.Font = CType(resources.GetObject("txtRegFolder.Font"), System.Drawing.Font)
         Me.txtRegFolder.ImeMode = CType(resources.GetObject("txtRegFolder.ImeMode"), System.Windows.Forms.ImeMode)
@@ -378,7 +378,7 @@ Partial Class frmOptions
         Me.txtBackupItemFolder.ButtonImage = Nothing
         Me.txtBackupItemFolder.Dock = CType(resources.GetObject("txtBackupItemFolder.Dock"), System.Windows.Forms.DockStyle)
         Me.txtBackupItemFolder.Enabled = CBool(resources.GetObject("txtBackupItemFolder.Enabled"))
-        Me.txtBackupItemFolder.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.FolderPath
+        Me.txtBackupItemFolder.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.Folder
         Me.txtBackupItemFolder.FilePath = ""
         Me.txtBackupItemFolder.Font = CType(resources.GetObject("txtBackupItemFolder.Font"), System.Drawing.Font)
         Me.txtBackupItemFolder.ImeMode = CType(resources.GetObject("txtBackupItemFolder.ImeMode"), System.Windows.Forms.ImeMode)
@@ -817,7 +817,7 @@ Partial Class frmOptions
         Me.txtDestination.ButtonImage = Nothing
         Me.txtDestination.Dock = CType(resources.GetObject("txtDestination.Dock"), System.Windows.Forms.DockStyle)
         Me.txtDestination.Enabled = CBool(resources.GetObject("txtDestination.Enabled"))
-        Me.txtDestination.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.FolderPath
+        Me.txtDestination.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.Folder
         Me.txtDestination.FilePath = ""
         Me.txtDestination.Font = CType(resources.GetObject("txtDestination.Font"), System.Drawing.Font)
         Me.txtDestination.ImeMode = CType(resources.GetObject("txtDestination.ImeMode"), System.Windows.Forms.ImeMode)

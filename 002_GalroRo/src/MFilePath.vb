@@ -351,31 +351,6 @@ Public Class MFilePath
         End If
     End Sub
 
-    ''' <summary>
-    ''' Returns the selected folder, DefaultDir when none was selected, or "Source: Message" of an
-    ''' exception. The caller puts any of these into the TextBox.
-    ''' </summary>
-    Private Function SelectFolder(Optional ByVal Message As String = "", Optional ByVal StartDir As String = "", Optional ByVal DefaultDir As String = "", Optional ByVal ShowEditBox As Boolean = False, Optional ByVal UseNewUI As Boolean = True, Optional ByVal RootFolder As clsFBD.eRootFolder = clsFBD.eRootFolder.Desktop, Optional ByVal BrowseFor As clsFBD.eBrowseType = clsFBD.eBrowseType.Folders) As String
-        Dim objFD As clsFBD = Nothing
-        Try
-            objFD = New clsFBD
-            With objFD
-                .BrowseFor = BrowseFor
-                .RootFolder = RootFolder
-                .Message = Message
-                .ShowEditBox = ShowEditBox
-                .UseNewUI = UseNewUI
-                .StartDir = StartDir
-                .ShowDialog()
-                SelectFolder = IIf(.SelectedPath = "", DefaultDir, .SelectedPath)
-            End With
-        Catch objEx As System.Exception
-            SelectFolder = objEx.Source & ": " & objEx.Message
-        Finally
-            objFD.Dispose()
-            objFD = Nothing
-        End Try
-    End Function
 
 #End Region
 
@@ -413,3 +388,34 @@ Public Class MFilePath
         cmdBrowse.Font = Me.Font
     End Sub
 End Class
+
+''' <summary>
+''' The folder browsing that MFilePath and the program share.
+''' </summary>
+Public Module basGalroRo
+    ''' <summary>
+    ''' Returns the selected folder, DefaultDir when none was selected, or "Source: Message" of an
+    ''' exception. The caller puts any of these into the TextBox.
+    ''' </summary>
+    Public Function SelectFolder(Optional ByVal Message As String = "", Optional ByVal StartDir As String = "", Optional ByVal DefaultDir As String = "", Optional ByVal ShowEditBox As Boolean = False, Optional ByVal UseNewUI As Boolean = True, Optional ByVal RootFolder As clsFBD.eRootFolder = clsFBD.eRootFolder.Desktop, Optional ByVal BrowseFor As clsFBD.eBrowseType = clsFBD.eBrowseType.Folders) As String
+        Dim objFD As clsFBD = Nothing
+        Try
+            objFD = New clsFBD
+            With objFD
+                .BrowseFor = BrowseFor
+                .RootFolder = RootFolder
+                .Message = Message
+                .ShowEditBox = ShowEditBox
+                .UseNewUI = UseNewUI
+                .StartDir = StartDir
+                .ShowDialog()
+                SelectFolder = IIf(.SelectedPath = "", DefaultDir, .SelectedPath)
+            End With
+        Catch objEx As System.Exception
+            SelectFolder = objEx.Source & ": " & objEx.Message
+        Finally
+            objFD.Dispose()
+            objFD = Nothing
+        End Try
+    End Function
+End Module

@@ -1,0 +1,3 @@
+Public Class frmNewRegItem
+ Inherits Form
+End Class
