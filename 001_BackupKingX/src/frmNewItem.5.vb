@@ -26,7 +26,7 @@ Partial Public Class frmNewItem
 	Private Sub cmdSource_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSource.Click
 		
 		g_SelectedFolder = Me.txtSource.Text
-		Dim d As System.Collections.Specialized.StringCollection = New System.Collections.Specialized.StringCollection
+		Dim d As New Hashtable
 		Dim f As String
 		Dim frm As New frmSource
 		
@@ -34,7 +34,7 @@ Partial Public Class frmNewItem
 		' frmSource as separate entries.
 		If g_SelectedFolder.Length <> 0 Then
 			For Each f In g_SelectedFolder.Split("|")
-				d.Add(f)
+				d(f) = Nothing
 			Next
 			frm.tvsource.HasSelectedFolder = d
 		End If

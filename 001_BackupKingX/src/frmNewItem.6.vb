@@ -1,6 +1,5 @@
 Imports GalroRo
 Imports System.IO
-Imports Microsoft.VisualBasic.Compatibility
 
 Partial Public Class frmNewItem
     Inherits System.Windows.Forms.Form

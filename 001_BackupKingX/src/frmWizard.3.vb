@@ -5,7 +5,6 @@ Imports System.Data
 Imports Microsoft.Win32
 Imports System.IO.Compression
 Imports System.Collections
-Imports Microsoft.VisualBasic.Compatibility
 Imports System.Security.Cryptography
 Imports System.Text
 Imports System.Windows.Forms
