@@ -7,9 +7,10 @@
  * LockWindowUpdate, GetDesktopWindow, SetFocus, DestroyWindow, IsWindowEnabled, MoveWindow,
  * SetWindowLongA, GetWindowLongA, CallWindowProcA, GetForegroundWindow.
  * Handles are int32 in the VB declarations (IntPtr in GalroRo's SendMessageA); the
- * parameters that can be either are taken as intptr_t and ignored.
+ * parameters that can be either are taken as intptr_t.
  */
 #include <stdint.h>
+#include <stdlib.h>
 
 /* HWND FindWindowA(LPCSTR lpClassName, LPCSTR lpWindowName): no such window: 0. */
 int32_t FindWindowA(const char *lpClassName, const char *lpWindowName)
@@ -18,11 +19,46 @@ int32_t FindWindowA(const char *lpClassName, const char *lpWindowName)
     return 0;
 }
 
-/* LRESULT SendMessageA(HWND, UINT, WPARAM, LPARAM): nobody to receive it: 0.
- * lParam is an Integer, an IntPtr or a ByRef structure (TVITEM, TVHITTESTINFO) left untouched. */
-int32_t SendMessageA(intptr_t hWnd, int32_t Msg, int32_t wParam, intptr_t lParam)
+/* LRESULT SendMessageA(HWND, UINT, WPARAM, LPARAM): nobody else receives it, so 0, except for
+ * the tree-view item state that GalroRo's MTriStateFolder keeps in the native tree: TVM_SETITEM
+ * stores an item's state bits per item handle and TVM_GETITEM reads them back. lParam is then a
+ * TVITEM as GalroRo declares it (Mask, hItem, State, StateMask, ...). */
+#define TVM_GETITEM 0x110C
+#define TVM_SETITEM 0x110D
+typedef struct { int32_t mask; intptr_t hItem; int32_t state; int32_t stateMask; } TVITEM;
+typedef struct { intptr_t hItem; int32_t state; } ITEMSTATE;
+static ITEMSTATE *items;
+static int itemCount, itemCap;
+
+static ITEMSTATE *find_item(intptr_t hItem, int add)
 {
-    (void)hWnd; (void)Msg; (void)wParam; (void)lParam;
+    for (int i = 0; i < itemCount; i++)
+        if (items[i].hItem == hItem) return &items[i];
+    if (!add) return 0;
+    if (itemCount == itemCap) {
+        itemCap = itemCap ? itemCap * 2 : 256;
+        items = realloc(items, itemCap * sizeof *items);
+    }
+    items[itemCount].hItem = hItem;
+    items[itemCount].state = 0;
+    return &items[itemCount++];
+}
+
+intptr_t SendMessageA(intptr_t hWnd, int32_t Msg, intptr_t wParam, intptr_t lParam)
+{
+    TVITEM *tv = (TVITEM *)lParam;
+    ITEMSTATE *it;
+    (void)hWnd; (void)wParam;
+    if (Msg == TVM_SETITEM && tv) {
+        it = find_item(tv->hItem, 1);
+        it->state = (it->state & ~tv->stateMask) | (tv->state & tv->stateMask);
+        return 1;
+    }
+    if (Msg == TVM_GETITEM && tv) {
+        it = find_item(tv->hItem, 0);
+        tv->state = it ? it->state & tv->stateMask : 0;
+        return 1;
+    }
     return 0;
 }
 

@@ -125,6 +125,7 @@ Partial Public Class frmMain
         Me.Location = CType(resources.GetObject("$this.Location"), System.Drawing.Point)
         Me.MaximizeBox = False
         Me.MaximumSize = CType(resources.GetObject("$this.MaximumSize"), System.Drawing.Size)
+        Me.Menu = Me.mnuMain
         Me.MinimumSize = CType(resources.GetObject("$this.MinimumSize"), System.Drawing.Size)
         Me.Name = "frmMain"
         Me.RightToLeft = CType(resources.GetObject("$this.RightToLeft"), System.Windows.Forms.RightToLeft)

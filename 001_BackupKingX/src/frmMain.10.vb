@@ -498,6 +498,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SysIcon_DblClick(ByVal e As System.EventArgs) Handles SysIcon.DblClick
+        mnuShowMain_Click(Nothing, Nothing)
     End Sub
 
     Private Sub SysIcon_PopupMenu(ByVal e As System.EventArgs) Handles SysIcon.PopupMenu
