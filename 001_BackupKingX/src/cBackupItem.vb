@@ -35,7 +35,7 @@ Partial Public Class cBackupItem
     Public Id As Integer
     <XmlIgnoreAttribute()> Public Shared NowId As Integer
     <XmlIgnoreAttribute()> Public ExecuteRestoreCommandTemporarily As Boolean
-    <XmlIgnoreAttribute()> Public ExecuteRestoreCommandTemporarilyOldActionType As Boolean
+    <XmlIgnoreAttribute()> Public ExecuteRestoreCommandTemporarilyOldActionType As eActionType
     ''' <summary>
     ''' Returns the volume serial number for a root such as "D:\". BackupNow compares it with
     ''' SourceVolume or DestinationVolume to find a volume whose drive letter changed. The API
@@ -395,7 +395,7 @@ Partial Public Class cBackupItem
                     End If
                 End If
             End If
-            If Not CanBack Then Exit Sub
+            If Not (CanBack AndAlso accessBakWeek) Then Exit Sub
             ' The field is set rather than the property, so the list icon changes only when
             ' BackupNow sets IsBackuping.
             Me._IWantToBackup = True
@@ -771,7 +771,7 @@ TempDone4:
                             '' 如果檔案日期相同或早：不用備份
                             '' 如果相比新較晚：首先檢查檔案大小，如果相同則不備份
                             '' All else: save
-                            temp = CInt((fi2.LastWriteTime - fi.LastWriteTime).Seconds)
+                            temp = CInt((fi2.LastWriteTime - fi.LastWriteTime).TotalSeconds)
                             If temp < 0 Then fi2.Delete()
                         End If
                     End If
@@ -911,6 +911,7 @@ EndFunction:
         End If
         Dim di2 As New DirectoryInfo(dipath)
         di2.Create()
+        di2.Refresh()
         di2.Attributes = di.Attributes
     End Sub
     ''' <summary>
@@ -929,6 +930,7 @@ EndFunction:
         End If
         Dim TempSource As String = Me._Source
         Dim TempTarget As String = Me._Destination
+        Dim TempKeepPath As Boolean = Me.KeepPath
         REM ===================
         Try
             If Me.KeepPath Then
@@ -968,7 +970,7 @@ EndFunction:
             REM ===================
             Me._Source = TempSource
             Me._Destination = TempTarget
-            Me.KeepPath = True
+            Me.KeepPath = TempKeepPath
         End Try
     End Sub
     ''' <summary>
@@ -1147,7 +1149,7 @@ All:
                     d3 = New DirectoryInfo(Path.Combine(DestinationFolder, d2.Name))
                 End If
                 Me.DirectoryCount += 1
-                If Not d3.Exists Then d3.Create()
+                If Not d3.Exists Then d3.Create() : d3.Refresh()
                 d3.Attributes = d2.Attributes
                 TotalLen += HandleSource(FileCollection, d2, DestinationFolder)
             Next
@@ -1204,7 +1206,7 @@ All:
                 If Not d3.Exists Then
                     Me.DirectoryCount += 1
                     '當資料夾不存在時，建立存在的資料夾
-                    If Not d3.Exists Then d3.Create()
+                    If Not d3.Exists Then d3.Create() : d3.Refresh()
                     d3.Attributes = d2.Attributes
                 End If
                 TotalLen += HandleDestination(FileCollection, d2, DestinationFolder)
@@ -1243,12 +1245,12 @@ EndFunction:
             secondtime = New FileInfo(IO.Path.Combine(Me._Destination, firsttime.Name))
         End If
         Me.KeepPath = False
-        ' The direction follows the seconds component of the difference between the copy and the
+        ' The direction follows the difference in seconds between the copy and the
         ' control file. Anything other than a missing copy, a negative value or a positive value
         ' skips the run.
-        If Not secondtime.Exists OrElse (secondtime.LastWriteTime - firsttime.LastWriteTime).Seconds < 0 Then
+        If Not secondtime.Exists OrElse (secondtime.LastWriteTime - firsttime.LastWriteTime).TotalSeconds < 0 Then
             Me._Destination = secondtime.DirectoryName
-        ElseIf (secondtime.LastWriteTime - firsttime.LastWriteTime).Seconds > 0 Then
+        ElseIf (secondtime.LastWriteTime - firsttime.LastWriteTime).TotalSeconds > 0 Then
             Me._Destination = firsttime.DirectoryName
             Me._Source = secondtime.DirectoryName
         Else
@@ -1382,6 +1384,7 @@ Exclude:
                 fi2 = CType(Me.FileCollection.Item(fi), FileInfo)
                 If Not Directory.Exists(fi2.Directory.FullName) Then fi2.Directory.Create() '416
                 If MotoFileCopy(fi.FullName, fi2.FullName, False) Then
+                    fi2.Refresh()
                     fi2.Attributes = fi.Attributes
                     System.Windows.Forms.Application.DoEvents()
                     PrintTortbLog(Environment.NewLine & "Backup """ & fi.FullName & """ as """ & fi2.FullName & """", eRtbLogColor.MsgColor, rtbLog)

@@ -340,7 +340,7 @@ Partial Public Class frmMain
             If bi IsNot Nothing Then
                 ' The previous action type is kept so it can be put back after the temporary
                 ' restore.
-                bi.ExecuteRestoreCommandTemporarilyOldActionType = CUInt(bi.ActionType)
+                bi.ExecuteRestoreCommandTemporarilyOldActionType = bi.ActionType
                 bi.ExecuteRestoreCommandTemporarily = True
                 bi.ActionType = cBackupItem.eActionType.Restore
                 bi.IWantToBackup = True

@@ -170,7 +170,9 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub cmdPause_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPause.Click
-		Me.mnuPauseAction_Click(Nothing, Nothing)
+		' The popup sets the pause item's text from the selected jobs, which the click reads.
+		Me.mnuAction_Popup(Nothing, Nothing)
+		Me.mnuPauseAction_Click(mnuPauseAction, Nothing)
 	End Sub
 
 	Private Sub cmdStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdStop.Click

@@ -452,7 +452,7 @@ Partial Public Class frmNewItem
 			If .FormatDeny.Length Then .FormatDeny = .FormatDeny.Substring(1)
 			
 			If chkIncludeSub.Checked AndAlso lstDenyFolder.Items.Count Then
-				If .DenyFolder Is Nothing Then .DenyFolder = New Collections.Hashtable
+				.DenyFolder = New Collections.Hashtable
 				For i = 0 To lstDenyFolder.Items.Count - 1
 					If lstDenyFolder.GetItemChecked(i) Then
 						' The keys are folder paths and the values are unused.
@@ -460,6 +460,7 @@ Partial Public Class frmNewItem
 					End If
 				Next
 			End If
+			.FreqWeek = cbFreqWeek.SelectedIndex
 			' These values become the defaults that LoadItemToOCX and frmNewItem_Load read for the
 			' next new item.
 			Call SaveSetting(Application.ProductName, "Config-NewItem", "Schedule", .Schedule)
