@@ -363,7 +363,7 @@ Public Class clsRecord
                     vartypename = varinfo.FieldType.Name
                     Select Case vartypename
                         Case "Int16"
-                            ' Only these five field types are read back. Fields of other types are
+                            ' Only these field types are read back. Fields of other types are
                             ' still written by the save branch but keep their value on load.
                             varinfo.SetValue(RefForm, Convert.ToInt16(GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)))
                         Case "Int32"
@@ -374,6 +374,8 @@ Public Class clsRecord
                             varinfo.SetValue(RefForm, Convert.ToByte(GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)))
                         Case "Boolean"
                             varinfo.SetValue(RefForm, Convert.ToBoolean(GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)))
+                        Case "String"
+                            varinfo.SetValue(RefForm, GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm)))
                     End Select
                 Else            '写入
                     SaveSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)
