@@ -11,7 +11,16 @@ Friend Module Program
     Public WorkDir As String
 
     Public Sub FreshSettings()
-        Registry.CurrentUser.CreateSubKey("Software\VB and VBA Program Settings").DeleteSubKeyTree("BackupKingX", False)
+        ' The values are cleared one by one: Mono keeps a deleted key's sub-keys open in this process.
+        Using settings As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\VB and VBA Program Settings\BackupKingX")
+            For Each section As String In settings.GetSubKeyNames()
+                Using key As RegistryKey = settings.OpenSubKey(section, True)
+                    For Each name As String In key.GetValueNames()
+                        key.DeleteValue(name)
+                    Next
+                End Using
+            Next
+        End Using
         WorkDir = Path.Combine(Path.GetTempPath(), "bkx-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(WorkDir)
         For Each folder As String In New String() {"BackupItem", "RegItem", "RegDestination", "LogItem"}
@@ -39,10 +48,52 @@ Friend Module Program
     End Function
 
     Public Sub ExitMain()
-        g_frmMain.mnuExit.PerformClick()
-        Pump()
+        Dim frm As frmMain = g_frmMain
+        frm.mnuExit.PerformClick()
+        ' The close, and the saving in it, ends before the next start reads the settings.
+        Dim until As Date = Now.AddSeconds(10)
+        Do Until frm.IsDisposed OrElse Now > until
+            Pump(50)
+        Loop
         g_frmMain = Nothing
     End Sub
+
+    ''' <summary>
+    ''' Answers the next form that answer accepts (a dialog or a message box), once the modal loop
+    ''' that the caller is about to start shows it.
+    ''' </summary>
+    Public Sub WhenShown(ByVal answer As Func(Of Form, Boolean))
+        Dim t As New Timer
+        t.Interval = 100
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Visible AndAlso f IsNot g_frmMain AndAlso answer(f) Then
+                                       t.Stop()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next message box with result.
+    ''' </summary>
+    Public Sub AnswerMessageBox(ByVal result As DialogResult)
+        WhenShown(Function(f)
+                      If f.GetType().Name <> "MessageBoxForm" Then Return False
+                      f.DialogResult = result
+                      Return True
+                  End Function)
+    End Sub
+
+    ''' <summary>
+    ''' A folder under a one-letter root folder, which the code takes for a drive.
+    ''' </summary>
+    Public Function DriveFolder(ByVal drive As String) As String
+        DriveFolder = Path.Combine("/" & drive, Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(DriveFolder)
+    End Function
 
     Public Sub Pump(Optional ByVal milliseconds As Integer = 300)
         Dim until As Date = Now.AddMilliseconds(milliseconds)

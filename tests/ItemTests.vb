@@ -1,0 +1,130 @@
+Imports System.IO
+Imports BackupKingX
+
+Public Class ItemTests
+    Private Function SavedItem(ByVal name As String, ByVal source As String, ByVal destination As String) As cBackupItem
+        SavedItem = New cBackupItem
+        SavedItem.Name = name
+        SavedItem.Source = source
+        SavedItem.Destination = destination
+        SavedItem.FormatAllow = "*.*"
+        SavedItem.IsNewItem = False
+        Directory.CreateDirectory(Path.Combine(WorkDir, "BackupItem"))
+        cBackupItem.SerializeItem(SavedItem, Path.Combine(WorkDir, "BackupItem", name & ".xml"))
+    End Function
+
+    Private Function Item(ByVal frm As frmMain, ByVal index As Integer) As cBackupItem
+        Return CType(frm.lvMain.Items(index).Tag, cBackupItem)
+    End Function
+
+    <Fact>
+    Public Sub EditingAnItemSavesItAndARenameDropsTheOldFile()
+        FreshSettings()
+        SavedItem("Old", DriveFolder("s"), DriveFolder("b"))
+        Dim frm As frmMain = StartMain(False)
+        Try
+            frm.lvMain.Items(0).Selected = True
+            WhenShown(Function(f)
+                          Dim editor As frmNewItem = TryCast(f, frmNewItem)
+                          If editor Is Nothing Then Return False
+                          editor.txtName.Text = "New"
+                          editor.cmdOK.PerformClick()
+                          Return True
+                      End Function)
+            frm.mnuItemContent.PerformClick()
+            Assert.Equal("New", Item(frm, 0).Name)
+            Assert.Equal("New", frm.lvMain.Items(0).Text)
+            Assert.False(File.Exists(Path.Combine(WorkDir, "BackupItem", "Old.xml")))
+        Finally
+            ExitMain()
+        End Try
+        ' Exit writes the items, and the next start lists them again.
+        Assert.True(File.Exists(Path.Combine(WorkDir, "BackupItem", "New.xml")))
+        frm = StartMain(False)
+        Try
+            Assert.Equal(1, frm.lvMain.Items.Count)
+            Assert.Equal("New", Item(frm, 0).Name)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditorRefusesAnEmptyNameAndADuplicate()
+        FreshSettings()
+        Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
+        SavedItem("A", source, destination)
+        SavedItem("B", source, destination)
+        Dim frm As frmMain = StartMain(False)
+        Try
+            Dim a As cBackupItem = Item(frm, 0)
+            Dim other As String = IIf(a.Name = "A", "B", "A")
+            Dim editor As New frmNewItem(a)
+            editor.Show()
+            For Each name As String In New String() {"", other}
+                editor.txtName.Text = name
+                AnswerMessageBox(DialogResult.OK)
+                editor.cmdOK.PerformClick()
+                Assert.False(a.HasChanged)
+            Next
+            editor.Close()
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CloneAndDeleteChangeTheList()
+        FreshSettings()
+        SavedItem("One", DriveFolder("s"), DriveFolder("b"))
+        Dim frm As frmMain = StartMain(False)
+        Try
+            frm.lvMain.Items(0).Selected = True
+            frm.mnuCloneItem.PerformClick()
+            Assert.Equal(2, cBackupItem.BackupCollecion.Count)
+            Assert.Equal(2, frm.lvMain.Items.Count)
+            For Each row As ListViewItem In frm.lvMain.Items
+                row.Selected = (Item(frm, row.Index).Name = "One")
+            Next
+            AnswerMessageBox(DialogResult.Yes)
+            frm.cmdDelete.PerformClick()
+            Assert.Equal(1, frm.lvMain.Items.Count)
+            Assert.NotEqual("One", Item(frm, 0).Name)
+            Assert.False(File.Exists(Path.Combine(WorkDir, "BackupItem", "One.xml")))
+            AnswerMessageBox(DialogResult.Yes)
+            frm.mnuDeleteAllItem.PerformClick()
+            Assert.Equal(0, frm.lvMain.Items.Count)
+            Assert.Equal(0, cBackupItem.BackupCollecion.Count)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StartButtonRunsTheBackupAndWritesTheLog()
+        FreshSettings()
+        Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
+        Directory.CreateDirectory(Path.Combine(source, "sub"))
+        File.WriteAllText(Path.Combine(source, "a.txt"), "a")
+        File.WriteAllText(Path.Combine(source, "sub", "b.txt"), "b")
+        SavedItem("Run", source, destination)
+        Dim frm As frmMain = StartMain(False)
+        Try
+            frm.lvMain.Items(0).Selected = True
+            frm.cmdStart.PerformClick()
+            Dim copied As String = Path.Combine(destination, source.Substring(3), "sub", "b.txt")
+            Dim until As Date = Now.AddSeconds(20)
+            Do While Not (File.Exists(copied) AndAlso Item(frm, 0).LastTime <> "" AndAlso Not Item(frm, 0).IsBackuping) AndAlso Now < until
+                Pump(100)
+            Loop
+            ' KeepPath (the default) puts each source under the destination without its root.
+            Assert.Equal("a", File.ReadAllText(Path.Combine(destination, source.Substring(3), "a.txt")))
+            Assert.Equal("b", File.ReadAllText(copied))
+            Assert.NotEqual("", Item(frm, 0).NextTime)
+            Pump(500)
+            Assert.True(File.Exists(Path.Combine(WorkDir, "LogItem", "Run.txt")))
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+End Class
