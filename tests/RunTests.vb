@@ -1,0 +1,105 @@
+Imports System.IO
+Imports BackupKingX
+
+Public Class RunTests
+    Private Function NewItem(ByVal source As String, ByVal destination As String) As cBackupItem
+        NewItem = New cBackupItem
+        NewItem.Name = "Rules"
+        NewItem.Source = source
+        NewItem.Destination = destination
+        NewItem.FormatAllow = "*.*"
+        NewItem.IsNewItem = False
+    End Function
+
+    Private Sub Write(ByVal file As String, ByVal text As String, ByVal time As Date)
+        IO.File.WriteAllText(file, text)
+        IO.File.SetLastWriteTime(file, time)
+    End Sub
+
+    <Fact>
+    Public Sub BackupCopiesWhatTheItemsOptionsSay()
+        StartMain()
+        Try
+            Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
+            Dim old As Date = Now.AddHours(-2)
+            Directory.CreateDirectory(Path.Combine(source, "sub"))
+            Write(Path.Combine(source, "new.txt"), "new", old)
+            Write(Path.Combine(source, "skip.tmp"), "tmp", old)
+            Write(Path.Combine(source, "big.txt"), New String("x"c, 100), old)
+            Write(Path.Combine(source, "sub", "s.txt"), "sub", old)
+            Write(Path.Combine(source, "newer.txt"), "source", Now.AddHours(-1))
+            Write(Path.Combine(destination, "newer.txt"), "backup", old)
+            Write(Path.Combine(source, "same.txt"), "source", old)
+            Write(Path.Combine(destination, "same.txt"), "backup", old)
+            ' Older than its backup, by a whole minute: OverWrite puts the source back.
+            Write(Path.Combine(source, "older.txt"), "source", old)
+            Write(Path.Combine(destination, "older.txt"), "backup", old.AddMinutes(1))
+            Dim bi As cBackupItem = NewItem(source, destination)
+            bi.KeepPath = False
+            bi.IncludeSub = False
+            bi.FormatDeny = "*.tmp"
+            bi.MaxFileLenToDeny = 50
+            bi.BackupNow()
+            Assert.Equal("new", File.ReadAllText(Path.Combine(destination, "new.txt")))
+            Assert.False(File.Exists(Path.Combine(destination, "skip.tmp")))
+            Assert.False(File.Exists(Path.Combine(destination, "big.txt")))
+            Assert.False(File.Exists(Path.Combine(destination, "sub", "s.txt")))
+            Assert.Equal("source", File.ReadAllText(Path.Combine(destination, "newer.txt")))
+            Assert.Equal("backup", File.ReadAllText(Path.Combine(destination, "same.txt")))
+            Assert.Equal("source", File.ReadAllText(Path.Combine(destination, "older.txt")))
+
+            ' With sub-folders and the path kept, the source lands under the destination without its root.
+            bi.IncludeSub = True
+            bi.KeepPath = True
+            bi.BackupNow()
+            Assert.Equal("sub", File.ReadAllText(Path.Combine(destination, source.Substring(3), "sub", "s.txt")))
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SchedulesFlagTheItemOnlyOnTheirDayAndTime()
+        StartMain()
+        Try
+            If Now.Second > 57 Then Threading.Thread.Sleep(3000)
+            Dim time As String = Now.ToString("HH:mm")
+            Dim today As Integer = Weekday(Now) - 1
+            Dim bi As cBackupItem = NewItem(DriveFolder("s"), DriveFolder("b"))
+            For Each c In New Object() {New Object() {"7|" & time, True}, New Object() {((today + 1) Mod 7) & "|" & time, False}, New Object() {today & "|" & Now.AddMinutes(-5).ToString("HH:mm"), False}, New Object() {today & "|" & time, True}}
+                bi.Schedule = c(0)
+                bi.IWantToBackup = False
+                bi.TimerItem(Nothing)
+                Assert.Equal(CBool(c(1)), bi.IWantToBackup)
+            Next
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RestoreOnceCopiesBackAndKeepsTheItemsSettings()
+        FreshSettings()
+        Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
+        File.WriteAllText(Path.Combine(destination, "a.txt"), "saved")
+        Dim bi As cBackupItem = NewItem(source, destination)
+        bi.KeepPath = False
+        Directory.CreateDirectory(Path.Combine(WorkDir, "BackupItem"))
+        cBackupItem.SerializeItem(bi, Path.Combine(WorkDir, "BackupItem", "Rules.xml"))
+        Dim frm As frmMain = StartMain(False)
+        Try
+            bi = CType(frm.lvMain.Items(0).Tag, cBackupItem)
+            frm.lvMain.Items(0).Selected = True
+            frm.mnuExecuteRestoreCommandTemporarily.PerformClick()
+            Dim until As Date = Now.AddSeconds(20)
+            Do Until (File.Exists(Path.Combine(source, "a.txt")) AndAlso bi.ActionType = cBackupItem.eActionType.Backup) OrElse Now > until
+                Pump(100)
+            Loop
+            Assert.Equal("saved", File.ReadAllText(Path.Combine(source, "a.txt")))
+            Assert.Equal(cBackupItem.eActionType.Backup, bi.ActionType)
+            Assert.False(bi.KeepPath)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+End Class
