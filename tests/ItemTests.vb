@@ -127,4 +127,32 @@ Public Class ItemTests
             ExitMain()
         End Try
     End Sub
+    <Fact>
+    Public Sub EditorStoresTheFrequencyAndSavesTheSameItemTwice()
+        FreshSettings()
+        Dim source As String = DriveFolder("s")
+        Directory.CreateDirectory(Path.Combine(source, "skip"))
+        SavedItem("Weekly", source, DriveFolder("b"))
+        Dim frm As frmMain = StartMain(False)
+        Try
+            Dim bi As cBackupItem = Item(frm, 0)
+            Dim editor As New frmNewItem(bi)
+            editor.Show()
+            editor.cbFreqWeek.SelectedIndex = 2
+            editor.lstDenyFolder.Items.Add(Path.Combine(source, "skip"))
+            editor.lstDenyFolder.SetItemChecked(0, True)
+            For n As Integer = 1 To 2
+                ' OK hides the editor; the program shows it again for the next edit.
+                editor.Show()
+                bi.HasChanged = False
+                editor.cmdOK.PerformClick()
+                Assert.True(bi.HasChanged)
+            Next
+            Assert.Equal(2, bi.FreqWeek)
+            Assert.True(bi.DenyFolder.ContainsKey(Path.Combine(source, "skip")))
+            editor.Close()
+        Finally
+            ExitMain()
+        End Try
+    End Sub
 End Class
