@@ -13,6 +13,10 @@ Public Class ItemTests
         cBackupItem.SerializeItem(SavedItem, Path.Combine(WorkDir, "BackupItem", name & ".xml"))
     End Function
 
+    Private Sub ClickColumn(ByVal list As ListView, ByVal column As Integer)
+        GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list, New Object() {New ColumnClickEventArgs(column)})
+    End Sub
+
     Private Function Item(ByVal frm As frmMain, ByVal index As Integer) As cBackupItem
         Return CType(frm.lvMain.Items(index).Tag, cBackupItem)
     End Function
@@ -151,6 +155,32 @@ Public Class ItemTests
             Assert.Equal(2, bi.FreqWeek)
             Assert.True(bi.DenyFolder.ContainsKey(Path.Combine(source, "skip")))
             editor.Close()
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub ViewButtonsFilterTheListAndAColumnClickSortsIt()
+        FreshSettings()
+        Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
+        SavedItem("B", source, destination)
+        SavedItem("A", source, destination)
+        Dim restore As cBackupItem = SavedItem("C", source, destination)
+        restore.ActionType = cBackupItem.eActionType.Restore
+        cBackupItem.SerializeItem(restore, Path.Combine(WorkDir, "BackupItem", "C.xml"))
+        Dim frm As frmMain = StartMain(False)
+        Try
+            Assert.Equal(3, frm.lvMain.Items.Count)
+            ' The view buttons work as radio buttons: each shows the items of its action type.
+            frm.cmdViewRestore.PerformClick()
+            Assert.Equal(1, frm.lvMain.Items.Count)
+            Assert.Equal("C", frm.lvMain.Items(0).Text)
+            frm.cmdViewBackup.PerformClick()
+            Assert.Equal(2, frm.lvMain.Items.Count)
+            ClickColumn(frm.lvMain, 0)
+            Assert.Equal("A", frm.lvMain.Items(0).Text)
+            ClickColumn(frm.lvMain, 0)
+            Assert.Equal("B", frm.lvMain.Items(0).Text)
         Finally
             ExitMain()
         End Try

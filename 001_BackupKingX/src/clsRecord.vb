@@ -363,8 +363,8 @@ Public Class clsRecord
                     vartypename = varinfo.FieldType.Name
                     Select Case vartypename
                         Case "Int16"
-                            ' Only these field types are read back. Fields of other types are
-                            ' still written by the save branch but keep their value on load.
+                            ' Only these field types and enums are read back. Fields of other
+                            ' types are still written by the save branch but keep their value on load.
                             varinfo.SetValue(RefForm, Convert.ToInt16(GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)))
                         Case "Int32"
                             varinfo.SetValue(RefForm, Convert.ToInt32(GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)))
@@ -376,6 +376,8 @@ Public Class clsRecord
                             varinfo.SetValue(RefForm, Convert.ToBoolean(GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)))
                         Case "String"
                             varinfo.SetValue(RefForm, GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm)))
+                        Case Else
+                            If varinfo.FieldType.IsEnum Then varinfo.SetValue(RefForm, [Enum].Parse(varinfo.FieldType, GetSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)))
                     End Select
                 Else            '写入
                     SaveSetting(Application.ProductName, "MotoVarRecord-" & RefForm.Name, varinfo.Name, varinfo.GetValue(RefForm).ToString)

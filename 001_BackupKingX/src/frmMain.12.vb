@@ -239,6 +239,10 @@ Partial Public Class frmMain
         mnuEnableToolTip.Checked = Not mnuEnableToolTip.Checked
     End Sub
 
+    Private Sub mnuSaveDataInTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveDataInTime.Click
+        mnuSaveDataInTime.Checked = Not mnuSaveDataInTime.Checked
+    End Sub
+
     Private Sub mnuConfigOneButtonBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuConfigOneButtonBackup.Click
         Dim cOneButton As New frmUsbDisk
         cOneButton.ShowDialog(Me)

@@ -186,7 +186,7 @@ Partial Public Class frmMain
         Me.lvLanguage.HideSelection = False
         Me.lvLanguage.HoverSelection = True
         Me.lvLanguage.ImeMode = CType(resources.GetObject("lvLanguage.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.lvLanguage.Items.AddRange(New System.Windows.Forms.ListViewItem() {CType(resources.GetObject("lvLanguage.Items"), System.Windows.Forms.ListViewItem)})
+        Me.lvLanguage.Items.AddRange(New System.Windows.Forms.ListViewItem() {CType(resources.GetObject("lvLanguage.Items"), System.Windows.Forms.ListViewItem), CType(resources.GetObject("lvLanguage.Items1"), System.Windows.Forms.ListViewItem), CType(resources.GetObject("lvLanguage.Items2"), System.Windows.Forms.ListViewItem), CType(resources.GetObject("lvLanguage.Items3"), System.Windows.Forms.ListViewItem)})
         Me.lvLanguage.LabelWrap = CBool(resources.GetObject("lvLanguage.LabelWrap"))
         Me.lvLanguage.Location = CType(resources.GetObject("lvLanguage.Location"), System.Drawing.Point)
         Me.lvLanguage.MultiSelect = False

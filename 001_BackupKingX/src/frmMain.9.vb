@@ -474,6 +474,8 @@ Partial Public Class frmMain
 
         tmrProtectRun.Enabled = mnuMonitorAutoExecuteProgram.Checked
         lvMain.CheckBoxes = mnuUseCheckBox.Checked
+        lvMain.View = IIf(mnuLsvLarge.Checked, View.LargeIcon, View.Details)
+        SetLsvViewToMenu()
 
         If FirstRun Then
         End If

@@ -74,13 +74,14 @@ Partial Public Class frmOptions
             .g_RegStartBackup = chkRegStartBackup.Checked
             .g_RegEnable = chkRegEnable.Checked
             .g_RegOverWrite = chkRegOverWrite.Checked
+            .g_RegDeadline = CInt(txtRegDeadline.Text)
         End With
 
         ' This runs whether the box is checked or not, so unchecking is passed on as well.
         InstallAutoRun(chkAutoRun.Checked, "", "", basMoto.eAutoRunLocation.Current_User, "/AutoRun")
         Me.Close()
     End Sub
-    Private Sub txtCopies_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtCopies_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtCopies.TextChanged
         ' Forces a count of at least 2: "abc" or "1" both become "2", while "5" is left alone.
         If Not IsNumeric(txtCopies.Text) Then
             txtCopies.Text = "2"
