@@ -42,4 +42,25 @@ Public Class StartTests
             Assert.Equal(0, second.ExitCode)
         End Using
     End Sub
+    <Fact>
+    Public Sub TrayMenuHidesAndShowsTheWindowAndClosingKeepsItRunning()
+        Dim frm As frmMain = StartMain()
+        Try
+            ' The tray icon is on by default; the menu item turns it off and on.
+            Assert.True(frm.mnuSysIcon.Checked)
+            frm.mnuSysIcon.PerformClick()
+            Assert.False(frm.mnuSysIcon.Checked)
+            frm.mnuSysIcon.PerformClick()
+            ' Closing only minimizes the window (a window manager then hides it to the tray).
+            frm.Close()
+            Pump()
+            Assert.False(frm.IsDisposed)
+            frm.cmnuHideMain.PerformClick()
+            Assert.False(frm.Visible)
+            frm.cmnuShowMain.PerformClick()
+            Assert.True(frm.Visible)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
 End Class
