@@ -121,8 +121,10 @@ Partial Public Class frmMain
             If itm.Name = strName Then r = itm : Exit For
         Next
         If r Is Nothing Then r = New cRegBackupItem
-        r.Name = strName : r.Key = key
-        Me.AddRegItemToMenu(r)
+        ' No dialog is shown, so the item is not left marked new (tmrRegItem_Tick stops at one).
+        r.Name = strName : r.Key = key : r.IsRegNewItem = False
+        ' An item already listed keeps its entry.
+        If r.mnuMe Is Nothing Then Me.AddRegItemToMenu(r)
     End Sub
 
     Private Sub mnuNewRegItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewRegItem.Click
@@ -263,7 +265,7 @@ Partial Public Class frmMain
             ' after it are not checked on this tick.
             If r.IsRegNewItem Then Return
 
-            ' Schedule is split on "|". For daily items the odd positions hold "hh:mm" times. For
+            ' Schedule is split on "|". For daily items the odd positions hold "HH:mm" times. For
             ' the other type, positions come in pairs: day at even positions, time at the next
             ' one.
             Dim cc() As String = r.Schedule.Split("|"c)
@@ -272,7 +274,7 @@ Partial Public Class frmMain
                 For i = 1 To cc.Length - 1 Step 2
                     ' Both the current and the next minute count as a match, which gives a
                     ' two-minute window per scheduled time.
-                    If cc(i) = Now.ToString("hh:mm") OrElse cc(i) = Now.AddMinutes(1).ToString("hh:mm") Then
+                    If cc(i) = Now.ToString("HH:mm") OrElse cc(i) = Now.AddMinutes(1).ToString("HH:mm") Then
                         sub_backup = True
                         Exit For
                     End If
@@ -300,7 +302,7 @@ Partial Public Class frmMain
                 For i = 0 To cc.Length - 1 Step 2
                     ' Weekday returns 1 for Sunday, so stored day numbers start at 0 for Sunday.
                     If cc(i) + 1 = Weekday(Now()) Then
-                        If cc(i + 1) = Now.ToString("hh:mm") OrElse cc(i + 1) = Now.AddMinutes(1).ToString("hh:mm") Then
+                        If cc(i + 1) = Now.ToString("HH:mm") OrElse cc(i + 1) = Now.AddMinutes(1).ToString("HH:mm") Then
                             sub_backup = True
                             Exit For
                         End If
@@ -368,7 +370,7 @@ Partial Public Class frmMain
         ' Remove the previous export so its size is not compared again.
         If File.Exists(bakNew) Then File.Delete(bakNew)
         strCmd = "regedit /e """ & bakNew & """ HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
-        Shell(strCmd, AppWinStyle.Hide, False)
+        Shell(strCmd, AppWinStyle.Hide, True)
         bakOld = Path.Combine(Application.StartupPath, "ProtectRunMachineOld.reg")
         ' The first export becomes the baseline without a warning.
         If Not File.Exists(bakOld) Then
@@ -388,7 +390,7 @@ Partial Public Class frmMain
         bakNew = Path.Combine(Application.StartupPath, "ProtectRunUserNew.reg")
         If File.Exists(bakNew) Then File.Delete(bakNew)
         strCmd = "regedit /e """ & bakNew & """ HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run"
-        Shell(strCmd, AppWinStyle.Hide, False)
+        Shell(strCmd, AppWinStyle.Hide, True)
         bakOld = Path.Combine(Application.StartupPath, "ProtectRunUserOld.reg")
         If Not File.Exists(bakOld) Then
             File.Move(bakNew, bakOld) '第一次监控

@@ -176,7 +176,7 @@ Partial Class frmRegSoftware
 		Me.txtDestination.Dock = CType(resources.GetObject("txtDestination.Dock"), System.Windows.Forms.DockStyle)
 		Me.txtDestination.Enabled = CType(resources.GetObject("txtDestination.Enabled"), Boolean)
 		Me.txtDestination.FileOrFolder = GalroRo.MFilePath.eFileOrFolder.Folder
-		Me.txtDestination.FilePath = "f:\fuck"
+		Me.txtDestination.FilePath = ""
 		Me.txtDestination.Font = CType(resources.GetObject("txtDestination.Font"), System.Drawing.Font)
 		Me.txtDestination.ImeMode = CType(resources.GetObject("txtDestination.ImeMode"), System.Windows.Forms.ImeMode)
 		Me.txtDestination.InitialPath = ""

@@ -1,0 +1,270 @@
+Imports System.IO
+Imports Microsoft.Win32
+Imports BackupKingX
+
+''' <summary>
+''' The registry menu, with the stand-in for regedit (stubs/regedit) that the build puts beside the
+''' program, where Mono finds it. Each test has keys of its own: Mono keeps an open key's values in
+''' the process, while regedit works in a process of its own.
+''' </summary>
+Public Class RegistryTests
+    Private Const UserShellFolders As String = "Software\Microsoft\Windows\CurrentVersion\Explorer\User Shell Folders"
+
+    ''' <summary>
+    ''' Clicks as a user would and answers the dialogs that the click shows, one reply each in turn: a
+    ''' DialogResult closes a message box, a path is typed into a file dialog and accepted, and an
+    ''' Action(Of Form) works one of the program's own dialogs (which is closed if the action fails).
+    ''' Dialogs past the replies are cancelled, so that a test ends instead of waiting.
+    ''' </summary>
+    Private Shared Sub Click(ByVal doClick As Action, ByVal ParamArray replies() As Object)
+        Dim queue As New Queue(replies), answered As New ArrayList, failure As Exception = Nothing
+        Dim t As New Timer
+        t.Interval = 100
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In New ArrayList(Application.OpenForms)
+                                   If Not f.Modal OrElse Not f.Visible OrElse answered.Contains(f) Then Continue For
+                                   answered.Add(f)
+                                   Dim reply As Object = If(queue.Count > 0, queue.Dequeue(), DialogResult.Cancel)
+                                   ' Begun after the tick, so that a dialog that the answer opens is answered in turn.
+                                   f.BeginInvoke(New MethodInvoker(Sub()
+                                                                       Try
+                                                                           If TypeOf reply Is DialogResult Then
+                                                                               f.DialogResult = CType(reply, DialogResult)
+                                                                           ElseIf TypeOf reply Is String Then
+                                                                               FileNameBox(f).Text = CStr(reply)
+                                                                               CType(f.AcceptButton, Button).PerformClick()
+                                                                           Else
+                                                                               CType(reply, Action(Of Form))(f)
+                                                                           End If
+                                                                       Catch ex As Exception
+                                                                           failure = ex
+                                                                           f.Close()
+                                                                       End Try
+                                                                   End Sub))
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            doClick()
+        Finally
+            t.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw New InvalidOperationException("A dialog's answer failed.", failure)
+        Assert.Equal(0, queue.Count)
+    End Sub
+
+    Private Shared Function FileNameBox(ByVal c As Control) As ComboBox
+        For Each child As Control In c.Controls
+            If TypeOf child Is ComboBox AndAlso CType(child, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then Return child
+            If FileNameBox(child) IsNot Nothing Then Return FileNameBox(child)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Waits for what a regedit started without waiting does.
+    ''' </summary>
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(20)
+        Do Until done() OrElse Now > until
+            Pump(100)
+        Loop
+        Assert.True(done())
+    End Sub
+
+    Private Shared Function ReadValue(ByVal keyName As String, ByVal name As String) As Object
+        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(keyName)
+            Return If(key Is Nothing, Nothing, key.GetValue(name))
+        End Using
+    End Function
+
+    Private Shared Sub WriteValue(ByVal keyName As String, ByVal name As String, ByVal value As Object)
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(keyName)
+            If value Is Nothing Then key.DeleteValue(name, False) Else key.SetValue(name, value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegistryItemIsExportedOnItsSchedule()
+        Const Key As String = "Software\BkxItemTest"
+        WriteValue(Key, "Text", "a ""b"" \c")
+        WriteValue(Key & "\Sub", "Count", 42)
+        ' Due in the coming minute; in the afternoon this tells "HH:mm" from "hh:mm".
+        Dim due As Date = Now.AddMinutes(1)
+        Dim fill As Action(Of Form) = Sub(f)
+                                          Dim dlg As frmNewRegItem = CType(f, frmNewRegItem)
+                                          dlg.txtName.Text = "Item"
+                                          dlg.txtKey.Text = "HKEY_CURRENT_USER\" & Key
+                                          dlg.txtHour.Text = due.ToString("HH")
+                                          dlg.txtMinute.Text = due.ToString("mm")
+                                          dlg.cmdTimeAdd.PerformClick()
+                                          dlg.cmdOK.PerformClick()
+                                      End Sub
+        Dim frm As frmMain = StartMain()
+        Dim reg As String = Path.Combine(WorkDir, "RegDestination", "Item.reg")
+        Try
+            Click(AddressOf frm.mnuNewRegItem.PerformClick, fill)
+            Assert.Equal("1.Item", frm.mnuRegistryBackup.MenuItems(frm.mnuRegItemStart.Index + 1).Text)
+            Assert.True(frm.tmrRegItem.Enabled)
+            frm.tmrRegItem.Interval = 100
+            WaitFor(Function() File.Exists(reg) AndAlso File.ReadAllText(reg).Contains("""Count""=dword:0000002a"))
+            frm.tmrRegItem.Stop()
+            Assert.Contains("[HKEY_CURRENT_USER\" & Key & "]" & vbCrLf & """Text""=""a \""b\"" \\c""", File.ReadAllText(reg))
+            Assert.Contains("[HKEY_CURRENT_USER\" & Key & "\Sub]", File.ReadAllText(reg), StringComparison.OrdinalIgnoreCase)
+        Finally
+            ExitMain()
+        End Try
+        ' Saved at exit, listed again at the next start.
+        frm = StartMain(False)
+        Try
+            Assert.Equal("1.Item", frm.mnuRegistryBackup.MenuItems(frm.mnuRegItemStart.Index + 1).Text)
+        Finally
+            ExitMain()
+            Registry.CurrentUser.DeleteSubKeyTree(Key, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SoftwareKeysAreExportedRestoredAndAddedOnceAsItems()
+        Const Vendor As String = "BkxSoftwareTest"
+        WriteValue("Software\" & Vendor & "\Product", "Name", "before")
+        Dim checkedKey As String = Nothing, folder As String = Nothing
+        Dim work As Action(Of Form) = Sub(f)
+                                          Dim dlg As frmRegSoftware = CType(f, frmRegSoftware)
+                                          For Each n As TreeNode In CType(dlg.tvRegistry.Controls(0), TreeView).Nodes(0).Nodes
+                                              n.Checked = String.Equals(n.Text, Vendor, StringComparison.OrdinalIgnoreCase)
+                                          Next
+                                          checkedKey = dlg.tvRegistry.GetCheckedPath()
+                                          dlg.txtDestination.Text = folder
+                                          dlg.cmdStartCreate.PerformClick()
+                                          ' The file is named after the key as Mono lists it (lower-cased).
+                                          Dim reg As String = Path.Combine(folder, checkedKey.Substring(checkedKey.LastIndexOf("\") + 1) & ".reg")
+                                          WaitFor(Function() File.Exists(reg) AndAlso File.ReadAllText(reg).Contains("before"))
+                                          WriteValue("Software\" & Vendor & "\Product", "Name", "after")
+                                          dlg.mnuRecover.PerformClick()
+                                          WaitFor(Function() "before".Equals(ReadValue("Software\" & Vendor & "\Product", "Name")))
+                                          dlg.mnuAddKeyToRegItem.PerformClick()
+                                          dlg.mnuAddKeyToRegItem.PerformClick()
+                                          dlg.Close()
+                                      End Sub
+        Dim frm As frmMain = StartMain()
+        folder = Path.Combine(WorkDir, "Software")
+        Try
+            ' No: the folder is not opened (Explorer is not here).
+            Click(AddressOf frm.mnuSoftwareRegistryInfo.PerformClick, work, DialogResult.No, DialogResult.OK, DialogResult.OK, DialogResult.OK)
+            Assert.Contains("regedit.exe /e """ & Path.GetFileName(checkedKey) & ".reg"" """ & checkedKey & """", File.ReadAllText(Path.Combine(folder, "SWBackup_Software_Info.bat")))
+            Assert.True(File.Exists(Path.Combine(folder, "Restore_Software_Info.bat")))
+            ' A key added again is the same item, and it takes part in the schedule.
+            Assert.Equal(1, cRegBackupItem.RegBackupCollecion.Count)
+            Dim item As cRegBackupItem = CType(cRegBackupItem.RegBackupCollecion(0), cRegBackupItem)
+            Assert.Equal(checkedKey, item.Key)
+            Assert.False(item.IsRegNewItem)
+        Finally
+            ExitMain()
+            Registry.CurrentUser.DeleteSubKeyTree("Software\" & Vendor, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserFoldersAreBackedUpSetAndRestored()
+        Dim existed As Boolean
+        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(UserShellFolders)
+            existed = key IsNot Nothing
+        End Using
+        Dim old As Object = ReadValue(UserShellFolders, "Personal")
+        WriteValue(UserShellFolders, "Personal", "/b/Documents")
+        Dim frm As frmMain = StartMain()
+        Dim saved As String = Path.Combine(WorkDir, "folders.reg")
+        Dim setPersonal As Action(Of Form) = Sub(f)
+                                                 Dim dlg As frmUserFolder = CType(f, frmUserFolder)
+                                                 dlg.cbUserFolder.SelectedItem = "Personal"
+                                                 dlg.txtUserFolder.FilePath = WorkDir
+                                                 dlg.cmdOK.PerformClick()
+                                             End Sub
+        Try
+            Click(AddressOf frm.mnuBackupUserFolderPath.PerformClick, saved, DialogResult.OK)
+            WaitFor(Function() File.Exists(saved) AndAlso File.ReadAllText(saved).Contains("""Personal""=""/b/Documents"""))
+            Click(AddressOf frm.mnuSetUserFolderPath.PerformClick, setPersonal)
+            Assert.Equal(WorkDir, ReadValue(UserShellFolders, "Personal"))
+            Click(AddressOf frm.mnuRestoreUserFolderPath.PerformClick, DialogResult.Yes, saved, DialogResult.OK)
+            WaitFor(Function() "/b/Documents".Equals(ReadValue(UserShellFolders, "Personal")))
+        Finally
+            ExitMain()
+            If existed Then WriteValue(UserShellFolders, "Personal", old) Else Registry.CurrentUser.DeleteSubKeyTree(UserShellFolders, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EveryRegFileOfAFolderIsImported()
+        Const Key As String = "Software\BkxImportTest"
+        Dim frm As frmMain = StartMain()
+        Dim folder As String = Path.Combine(WorkDir, "Import")
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, "a.reg"), "REGEDIT4" & vbCrLf & vbCrLf & "[HKEY_CURRENT_USER\" & Key & "]" & vbCrLf & """A""=""1""" & vbCrLf)
+        File.WriteAllText(Path.Combine(folder, "b.reg"), "REGEDIT4" & vbCrLf & vbCrLf & "[HKEY_CURRENT_USER\" & Key & "]" & vbCrLf & """B""=dword:00000002" & vbCrLf)
+        ' The folder dialog opens on the desktop, and OK picks it.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", folder)
+        Try
+            Click(AddressOf frm.mnuImportSomeFolderRegistry.PerformClick, DialogResult.OK, DialogResult.Yes, DialogResult.OK)
+            ' Both imports run at once, into one key.
+            WaitFor(Function() "1".Equals(ReadValue(Key, "A")) AndAlso 2.Equals(ReadValue(Key, "B")))
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Nothing)
+            ExitMain()
+            Registry.CurrentUser.DeleteSubKeyTree(Key, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProgramSettingsAreBackedUpResetAndRestored()
+        Dim frm As frmMain = StartMain()
+        Dim saved As String = Path.Combine(WorkDir, "settings.reg")
+        Dim regFolder As String = Path.Combine(WorkDir, "RegItem")
+        Try
+            Click(AddressOf frm.mnuBackupProgramSettings.PerformClick, saved, DialogResult.OK)
+            WaitFor(Function() File.Exists(saved) AndAlso File.ReadAllText(saved).Contains("""g_RegFolder""=""" & regFolder & """"))
+            Click(AddressOf frm.mnuResetProgramSettings.PerformClick, DialogResult.Yes)
+            Assert.Equal("", GetSetting("BackupKingX", "MotoVarRecord-frmMain", "g_RegFolder"))
+            Click(AddressOf frm.mnuRestoreProgramSettings.PerformClick, DialogResult.Yes, saved, DialogResult.OK)
+            WaitFor(Function() GetSetting("BackupKingX", "MotoVarRecord-frmMain", "g_RegFolder") = regFolder)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RunKeyMonitorAsksWhenTheRunKeyChanged()
+        Const Run As String = "Software\Microsoft\Windows\CurrentVersion\Run"
+        ' The monitor keeps its exports beside the program (here the test host).
+        Dim baseline As String = Path.Combine(Application.StartupPath, "ProtectRunUserOld.reg")
+        File.Delete(baseline)
+        WriteValue(Run, "BkxTest", "a")
+        Dim frm As frmMain = StartMain()
+        Try
+            frm.mnuMonitorAutoExecuteProgram.PerformClick()
+            frm.tmrProtectRun.Interval = 20
+            WaitFor(Function() File.Exists(baseline))
+            WriteValue(Run, "BkxTest", "a longer value")
+            ' No: regedit's window and Notepad are not opened.
+            Click(Sub() WaitFor(Function() File.ReadAllText(baseline).Contains("a longer value")), DialogResult.No)
+            frm.mnuMonitorAutoExecuteProgram.PerformClick()
+        Finally
+            ExitMain()
+            WriteValue(Run, "BkxTest", Nothing)
+            For Each f As String In Directory.GetFiles(Application.StartupPath, "ProtectRun*.reg")
+                File.Delete(f)
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OpenRegeditStartsTheStandIn()
+        Dim frm As frmMain = StartMain()
+        Try
+            ' Process.Start throws when regedit.exe is not found; the stand-in has no window and ends.
+            frm.mnuOpenRegedit.PerformClick()
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+End Class
