@@ -1,6 +1,6 @@
 /*
  * Stand-in for Windows' shell32.dll under Mono: Mono loads DllImport("shell32") as
- * libshell32.so. Only ShellExecuteA is called (mailto: links from the system menu).
+ * libshell32.so. Only ShellExecuteA is called (mailto: links and web addresses).
  * The Windows shell is not here: the file or URL is handed to xdg-open when it is on PATH,
  * otherwise nothing happens. Either way the answer is 42 (> 32 means success on Windows).
  */

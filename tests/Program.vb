@@ -35,6 +35,10 @@ Friend Module Program
         cBackupItem.AllHaveLoadedOver = False
         cBackupItem.BackupCollecion.Clear()
         cRegBackupItem.RegBackupCollecion.Clear()
+        ' The program's dialogs are made once per run; a new start makes them anew.
+        g_frmNewItem = Nothing
+        g_frmNewRegItem = Nothing
+        g_frmWizard = Nothing
         MyResources = New Resources.ResourceManager("BackupKingX.ResStr", GetType(frmMain).Assembly)
         g_frmBegin = New frmBegin
         g_frmBegin.Show()

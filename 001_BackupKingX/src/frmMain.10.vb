@@ -525,7 +525,7 @@ Partial Public Class frmMain
             ' command goes to the base class.
             Select Case m.WParam.ToInt32
                 Case 1001
-                    System.Diagnostics.Process.Start("http://www.author-home.example")
+                    ShellExecute(Handle.ToInt32, "open", "http://www.author-home.example", Nothing, Nothing, 5)
                     Exit Sub
 
                 Case 1002
@@ -629,11 +629,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuHomePage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHomepage.Click
-        Process.Start("http://www.author-home.example/BackupKingX")
+        ShellExecute(Handle.ToInt32, "open", "http://www.author-home.example/BackupKingX", Nothing, Nothing, 5)
     End Sub
 
     Private Sub mnuTorlalioHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMotoHome.Click
-        Process.Start("http://www.author-home.example")
+        ShellExecute(Handle.ToInt32, "open", "http://www.author-home.example", Nothing, Nothing, 5)
     End Sub
 #Region "ActionType"
     Private Sub cmnuActionType_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmnuActionType.Popup

@@ -140,6 +140,8 @@ Partial Public Class frmMain
         End If
 
         lvMain.BeginUpdate()
+        ' A row sorter still set would put the row back in its sorted place.
+        lvMain.ListViewItemSorter = Nothing
 
         ' The item is taken out first and then put back. Released over empty space it goes to the
         ' end; otherwise it goes before the item under the pointer.

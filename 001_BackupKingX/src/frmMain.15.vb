@@ -33,7 +33,7 @@ Partial Public Class frmMain
         ThreadPool.QueueUserWorkItem(AddressOf bi.BackupNow)
     End Sub
 
-    Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
+    Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click, mnuHelpContent.Click
         If File.Exists(Path.Combine(Application.StartupPath, "Help.chm")) Then
             Diagnostics.Process.Start(Path.Combine(Application.StartupPath, "Help.chm"))
         Else
