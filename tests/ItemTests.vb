@@ -145,6 +145,9 @@ Public Class ItemTests
             editor.cbFreqWeek.SelectedIndex = 2
             editor.lstDenyFolder.Items.Add(Path.Combine(source, "skip"))
             editor.lstDenyFolder.SetItemChecked(0, True)
+            ' Monday alone: the day list shows "every day" as partly checked.
+            editor.lstDate.SetItemChecked(1, True)
+            editor.lstDate.SetItemCheckState(7, CheckState.Indeterminate)
             For n As Integer = 1 To 2
                 ' OK hides the editor; the program shows it again for the next edit.
                 editor.Show()
@@ -153,6 +156,7 @@ Public Class ItemTests
                 Assert.True(bi.HasChanged)
             Next
             Assert.Equal(2, bi.FreqWeek)
+            Assert.StartsWith("1|", bi.Schedule)
             Assert.True(bi.DenyFolder.ContainsKey(Path.Combine(source, "skip")))
             editor.Close()
         Finally

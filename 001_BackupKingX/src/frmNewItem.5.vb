@@ -407,7 +407,8 @@ Partial Public Class frmNewItem
 			
 			.Schedule = ""
 			
-			If lstDate.GetItemChecked(7) = False Then
+			' Entry 7 is indeterminate when only some days are checked, which is not every day.
+			If lstDate.GetItemCheckState(7) <> CheckState.Checked Then
 				' Count - 2 stops before entry 7, which is handled in the Else branch.
 				For i = 0 To lstDate.Items.Count - 2
 					If lstDate.GetItemChecked(i) Then

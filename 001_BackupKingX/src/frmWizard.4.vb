@@ -195,32 +195,7 @@ Partial Public Class frmWizard
             .DestinationVolume = GetDriveID(.Destination.Substring(0, 3))
             .SourceVolume = GetDriveID(.Source.Substring(0, 3))
 
-            Dim ok As Boolean
-            Dim i, t As Integer
-            If lstTime.Items.Count = 0 Then lstTime.Items.Add("20:00")
-            For i = 0 To lstDate.Items.Count - 1
-                ok = ok Or lstDate.GetItemChecked(i)
-            Next
-            ' If no day is checked, the item runs every day (entry 7).
-            If ok = False Then
-                lstDate.SetItemChecked(7, True)
-                lstDate.SelectedIndex = 7
-            End If
-            .Schedule = ""
-            If lstDate.GetItemChecked(7) = False Then
-                For i = 0 To lstDate.Items.Count - 2
-                    If lstDate.GetItemChecked(i) Then
-                        For t = 0 To lstTime.Items.Count - 1
-                            .Schedule = .Schedule & "|" & i & "|" & lstTime.Items(t).ToString
-                        Next
-                    End If
-                Next
-            Else
-                For t = 0 To lstTime.Items.Count - 1
-                    .Schedule = .Schedule & "|7|" & lstTime.Items(t)
-                Next
-            End If
-            .Schedule = .Schedule.Substring(1)
+            .Schedule = BuildSchedule(lstDate, lstTime)
             .FreqWeek = cbFreqWeek.SelectedIndex
             .FormatAllow = "*.*"
 
@@ -297,89 +272,27 @@ Partial Public Class frmWizard
     End Sub
 
     Private Sub txtHour_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtHour.TextChanged
-        On Error Resume Next
-        If Val(txtHour.Text) > 23 Then
-            txtHour.Text = CStr(Val(txtHour.Text) Mod 24)
-        End If
+        WrapTime(txtHour, 24)
     End Sub
 
     Private Sub txtMinute_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMinute.TextChanged
-        On Error Resume Next
-        If Val(txtMinute.Text) > 59 Then
-            txtMinute.Text = CStr(Val(txtMinute.Text) Mod 60)
-        End If
+        WrapTime(txtMinute, 60)
     End Sub
 
     Private Sub txtMinute_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtMinute.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' Only digits, Enter (13), '.' (46) and Backspace (8) get through; Enter adds the time.
-        If KeyAscii < 48 Or KeyAscii > 57 Then
-            If KeyAscii <> 13 And KeyAscii <> 46 And KeyAscii <> 8 Then
-                KeyAscii = 0
-            Else
-                If KeyAscii = 13 Then
-                    cmdTimeAdd_Click(cmdTimeAdd, New System.EventArgs())
-                End If
-            End If
-        End If
-
-        If KeyAscii = 0 Then
-            eventArgs.Handled = True
-        End If
+        TimeKeyPress(eventArgs, cmdTimeAdd)
     End Sub
 
     Private Sub cmdTimeAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdTimeAdd.Click
-        ' "7" and "5" become "07:05"; a time already in the list is ignored.
-        Dim Time As String = Strings.Right("00" & txtHour.Text, 2) & ":" & Strings.Right("00" & txtMinute.Text, 2)
-
-        For Each i As String In lstTime.Items
-            If i = Time Then Exit Sub
-        Next
-        lstTime.Items.Add(Time)
+        AddTime(txtHour, txtMinute, lstTime)
     End Sub
 
     Private Sub cmdTimeOut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdTimeOut.Click
-        If lstTime.Items.Count = 0 Then
-            txtHour.Focus()
-            Exit Sub
-        End If
-        ' With nothing selected, the first entry is removed.
-        If lstTime.SelectedIndex = -1 Then
-            lstTime.Items.RemoveAt(0)
-        Else
-            lstTime.Items.RemoveAt(lstTime.SelectedIndex)
-        End If
-        If lstTime.Items.Count = 0 Then
-            txtHour.Focus()
-        End If
+        RemoveTime(lstTime, txtHour)
     End Sub
 
     Private Sub lstDate_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstDate.MouseUp
-        ' Entry 7 (every day) sums up entries 0 to 6: checked when all are, unchecked when none
-        ' are, indeterminate otherwise. Clicking entry 7 copies its state to all seven days.
-        If lstDate.SelectedIndex <> 7 Then
-            Dim i As Short
-            Dim allcheck As Boolean = True
-            Dim minicheck As Boolean = False
-            For i = 0 To 6
-                allcheck = allcheck And lstDate.GetItemChecked(i)
-                minicheck = minicheck Or lstDate.GetItemChecked(i)
-            Next
-            If allcheck Then
-                lstDate.SetItemCheckState(7, CheckState.Checked)
-            Else
-                If minicheck = False Then
-                    lstDate.SetItemCheckState(7, CheckState.Unchecked)
-                Else
-                    lstDate.SetItemCheckState(7, CheckState.Indeterminate)
-                End If
-            End If
-        Else
-            Dim i As Short
-            For i = 0 To 6
-                lstDate.SetItemChecked(i, lstDate.GetItemChecked(lstDate.SelectedIndex))
-            Next
-        End If
+        SumUpDays(lstDate)
     End Sub
 
     Private Sub txtName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.GotFocus
