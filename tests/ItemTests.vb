@@ -189,4 +189,22 @@ Public Class ItemTests
             ExitMain()
         End Try
     End Sub
+    <Fact>
+    Public Sub PauseButtonPausesAndResumesARunningItem()
+        FreshSettings()
+        SavedItem("Long", DriveFolder("s"), DriveFolder("b"))
+        Dim frm As frmMain = StartMain(False)
+        Try
+            Dim bi As cBackupItem = Item(frm, 0)
+            bi.IsBackuping = True
+            frm.lvMain.Items(0).Selected = True
+            frm.cmdPause.PerformClick()
+            Assert.True(bi.PauseAction)
+            frm.cmdPause.PerformClick()
+            Assert.False(bi.PauseAction)
+            bi.IsBackuping = False
+        Finally
+            ExitMain()
+        End Try
+    End Sub
 End Class

@@ -102,4 +102,21 @@ Public Class RunTests
             ExitMain()
         End Try
     End Sub
+    <Fact>
+    Public Sub SynchronizeCopiesWhatEachSideLacks()
+        StartMain()
+        Try
+            Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
+            File.WriteAllText(Path.Combine(source, "here.txt"), "here")
+            File.WriteAllText(Path.Combine(destination, "there.txt"), "there")
+            Dim bi As cBackupItem = NewItem(source, destination)
+            bi.KeepPath = False
+            bi.ActionType = cBackupItem.eActionType.Synchronize
+            bi.BackupNow()
+            Assert.Equal("here", File.ReadAllText(Path.Combine(destination, "here.txt")))
+            Assert.Equal("there", File.ReadAllText(Path.Combine(source, "there.txt")))
+        Finally
+            ExitMain()
+        End Try
+    End Sub
 End Class
