@@ -9,8 +9,7 @@ Public Class ItemTests
         SavedItem.Destination = destination
         SavedItem.FormatAllow = "*.*"
         SavedItem.IsNewItem = False
-        Directory.CreateDirectory(Path.Combine(WorkDir, "BackupItem"))
-        cBackupItem.SerializeItem(SavedItem, Path.Combine(WorkDir, "BackupItem", name & ".xml"))
+        SaveItem(SavedItem)
     End Function
 
     Private Sub ClickColumn(ByVal list As ListView, ByVal column As Integer)
@@ -171,7 +170,7 @@ Public Class ItemTests
         SavedItem("A", source, destination)
         Dim restore As cBackupItem = SavedItem("C", source, destination)
         restore.ActionType = cBackupItem.eActionType.Restore
-        cBackupItem.SerializeItem(restore, Path.Combine(WorkDir, "BackupItem", "C.xml"))
+        SaveItem(restore)
         Dim frm As frmMain = StartMain(False)
         Try
             Assert.Equal(3, frm.lvMain.Items.Count)

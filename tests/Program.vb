@@ -28,6 +28,14 @@ Friend Module Program
         Next
     End Sub
 
+    ''' <summary>
+    ''' Saves an item where the program keeps its items, as a user's earlier run did.
+    ''' </summary>
+    Public Sub SaveItem(ByVal item As cBackupItem)
+        Directory.CreateDirectory(Path.Combine(WorkDir, "BackupItem"))
+        cBackupItem.SerializeItem(item, Path.Combine(WorkDir, "BackupItem", item.Name & ".xml"))
+    End Sub
+
     Public Function StartMain(Optional ByVal fresh As Boolean = True) As frmMain
         If fresh Then FreshSettings()
         BINDUSB = False

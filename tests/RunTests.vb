@@ -84,8 +84,7 @@ Public Class RunTests
         File.WriteAllText(Path.Combine(destination, "a.txt"), "saved")
         Dim bi As cBackupItem = NewItem(source, destination)
         bi.KeepPath = False
-        Directory.CreateDirectory(Path.Combine(WorkDir, "BackupItem"))
-        cBackupItem.SerializeItem(bi, Path.Combine(WorkDir, "BackupItem", "Rules.xml"))
+        SaveItem(bi)
         Dim frm As frmMain = StartMain(False)
         Try
             bi = CType(frm.lvMain.Items(0).Tag, cBackupItem)

@@ -9,8 +9,7 @@ Public Class StartTests
         item.Name = "Saved"
         item.Source = WorkDir
         item.Destination = Path.Combine(WorkDir, "Out")
-        Directory.CreateDirectory(Path.Combine(WorkDir, "BackupItem"))
-        cBackupItem.SerializeItem(item, Path.Combine(WorkDir, "BackupItem", "Saved.xml"))
+        SaveItem(item)
 
         Dim frm As frmMain = StartMain(False)
         Try
