@@ -229,10 +229,6 @@ Public Class MiscTests
         Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
     End Function
 
-    Private Shared Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal args As EventArgs)
-        GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {args})
-    End Sub
-
     ''' <summary>Hands a message to the form's own WndProc, as Windows would.</summary>
     Private Shared Sub Send(ByVal frm As Form, ByVal msg As Integer, ByVal wParam As Integer)
         GetType(Form).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {Message.Create(frm.Handle, msg, New IntPtr(wParam), IntPtr.Zero)})

@@ -107,6 +107,13 @@ Friend Module Program
         Directory.CreateDirectory(DriveFolder)
     End Function
 
+    ''' <summary>
+    ''' Raises a control's event through its On... method, as a key or a click on it does.
+    ''' </summary>
+    Public Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal args As EventArgs)
+        GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {args})
+    End Sub
+
     Public Sub Pump(Optional ByVal milliseconds As Integer = 300)
         Dim until As Date = Now.AddMilliseconds(milliseconds)
         Do

@@ -72,6 +72,69 @@ Public Class WizardTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Ticks the folder in frmSource's tree with Space, as a user does; the drive "/" is the
+    ''' computer node's first child.
+    ''' </summary>
+    Private Sub Tick(ByVal tree As GalroRo.MTriStateFolder, ByVal folder As String)
+        Dim node As TreeNode = tree.Nodes(0).Nodes(0)
+        For Each part As String In folder.Substring(1).Split("/"c)
+            node.Expand()
+            For Each child As TreeNode In node.Nodes
+                If child.Text = part Then node = child
+            Next
+        Next
+        Assert.Equal(Path.GetFileName(folder), node.Text)
+        tree.SelectedNode = node
+        Raise(tree, "OnKeyUp", New KeyEventArgs(Keys.Space))
+    End Sub
+
+    <Fact>
+    Public Sub SourceTreeGivesTheTickedFoldersAndEnterLeavesTheDestination()
+        Dim main As frmMain = StartMain()
+        Try
+            Dim a As String = DriveFolder("s"), b As String = DriveFolder("s"), destination As String = DriveFolder("b")
+            File.WriteAllText(Path.Combine(a, "a.txt"), "a")
+            File.WriteAllText(Path.Combine(b, "b.txt"), "b")
+            Dim wiz As frmWizard = OpenWizard(main)
+            wiz.txtName.Text = Path.GetFileName(WorkDir)
+            wiz.cmdNext.PerformClick()
+            WhenShown(Function(f)
+                          Dim frm As frmSource = TryCast(f, frmSource)
+                          If frm Is Nothing Then Return False
+                          Tick(frm.tvsource, a)
+                          Tick(frm.tvsource, b)
+                          frm.cmdOK.PerformClick()
+                          Return True
+                      End Function)
+            wiz.cmdSelectSource.PerformClick()
+            Dim sources() As String = wiz.txtSource.Text.Split("|"c)
+            Array.Sort(sources)
+            Dim expected() As String = {"/s\" & Path.GetFileName(a), "/s\" & Path.GetFileName(b)}
+            Array.Sort(expected)
+            Assert.Equal(expected, sources)
+            wiz.cmdNext.PerformClick()
+            ' Enter in the destination box is Next.
+            wiz.txtDestination.FilePath = destination
+            Dim box As Control = wiz.txtDestination.Controls(1)
+            Assert.IsType(Of TextBox)(box)
+            Raise(box, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+            Assert.True(wiz.pActionType.Visible)
+            Dim item As cBackupItem = wiz.BackupItem
+            wiz.cbActionType.SelectedIndex = 0
+            wiz.cmdNext.PerformClick()
+            wiz.cmdNext.PerformClick()
+            wiz.cmdNext.PerformClick()
+            Pump()
+            ' The path is kept: each folder lands under the destination without its drive.
+            item.BackupNow()
+            Assert.Equal("a", File.ReadAllText(Path.Combine(destination, Path.GetFileName(a), "a.txt")))
+            Assert.Equal("b", File.ReadAllText(Path.Combine(destination, Path.GetFileName(b), "b.txt")))
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PagesCheckTheirFieldsAndExitAddsNothing()
         Dim main As frmMain = StartMain()

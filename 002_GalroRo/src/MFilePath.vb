@@ -299,6 +299,13 @@ Public Class MFilePath
     End Sub
 
     ''' <summary>
+    ''' The keys typed in the text box are this control's own KeyUp.
+    ''' </summary>
+    Private Sub txtFilePath_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFilePath.KeyUp
+        Me.OnKeyUp(e)
+    End Sub
+
+    ''' <summary>
     ''' A single dialog is kept for the life of the control, so it remembers the last file and
     ''' folder between clicks.
     ''' </summary>
