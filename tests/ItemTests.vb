@@ -77,6 +77,89 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub RefusedOkLeavesTheEditorOpenAndAddsNothing()
+        Dim dropped As String = DriveFolder("s")
+        Dim frm As frmMain = StartMain()
+        Try
+            Dim afterRefusal As DialogResult = DialogResult.Ignore
+            Dim refuse As Action(Of Form) = Sub(f)
+                                                Dim editor As frmNewItem = CType(f, frmNewItem)
+                                                editor.txtName.Text = ""
+                                                editor.cmdOK.PerformClick()
+                                                afterRefusal = editor.DialogResult
+                                                editor.cmdCancel.PerformClick()
+                                            End Sub
+            Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {dropped}), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)
+            Click(Sub() Raise(frm.lvMain, "OnDragDrop", drop), refuse, DialogResult.OK)
+            Assert.Equal(DialogResult.None, afterRefusal)
+            Assert.Equal(0, frm.lvMain.Items.Count)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditingKeepsTheItemsTypeDaysAndDynamicFolders()
+        FreshSettings()
+        Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
+        Dim restore As cBackupItem = SavedItem("Restore", source, destination)
+        restore.ActionType = cBackupItem.eActionType.Restore
+        restore.Schedule = "3|09:00"
+        restore.DynamicSource = True
+        restore.DynamicDestination = True
+        SaveItem(restore)
+        Dim monday As cBackupItem = SavedItem("Monday", source, destination)
+        monday.Schedule = "1|09:00"
+        SaveItem(monday)
+        ' The last new item was a weekly Backup.
+        SaveSetting("BackupKingX", "Config-NewItem", "ActionType", "0")
+        SaveSetting("BackupKingX", "Config-NewItem", "FreqWeek", "1")
+        Dim frm As frmMain = StartMain(False)
+        Try
+            ' OK with no change, on the Wednesday Restore item and then on the Monday item.
+            For Each name As String In New String() {"Restore", "Monday"}
+                For Each row As ListViewItem In frm.lvMain.Items
+                    row.Selected = (row.Text = name)
+                Next
+                Click(AddressOf frm.mnuItemContent.PerformClick, New Action(Of Form)(Sub(f) CType(f, frmNewItem).cmdOK.PerformClick()))
+            Next
+            restore = CType(frm.lvMain.FindItemWithText("Restore").Tag, cBackupItem)
+            Assert.Equal(cBackupItem.eActionType.Restore, restore.ActionType)
+            Assert.Equal(0, restore.FreqWeek)
+            Assert.True(restore.DynamicSource)
+            Assert.True(restore.DynamicDestination)
+            Assert.Equal("1|09:00", CType(frm.lvMain.FindItemWithText("Monday").Tag, cBackupItem).Schedule)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ListCheckBoxesAndTheContextMenuFollowTheItems()
+        FreshSettings()
+        Dim source As String = DriveFolder("s")
+        SavedItem("A", source, DriveFolder("b"))
+        SavedItem("B", source, DriveFolder("b"))
+        Dim frm As frmMain = StartMain(False)
+        Try
+            Dim popup As Reflection.MethodInfo = GetType(Menu).Assembly.GetType("System.Windows.Forms.ContextMenu").GetMethod("OnPopup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            ' The Action type entry hides with nothing chosen and comes back with a choice.
+            popup.Invoke(frm.cmnuLvMain, New Object() {EventArgs.Empty})
+            Assert.False(frm.cmnuActionType.Visible)
+            frm.lvMain.Items(1).Selected = True
+            popup.Invoke(frm.cmnuLvMain, New Object() {EventArgs.Empty})
+            Assert.True(frm.cmnuActionType.Visible)
+            ' With check boxes, ticking a row ticks it and names it in the status bar.
+            frm.mnuUseCheckBox.PerformClick()
+            frm.lvMain.Items(0).Checked = True
+            Assert.True(frm.lvMain.Items(0).Checked)
+            Assert.StartsWith("[" & frm.lvMain.Items(0).Text & "]--" & source, frm.sbpMsg.Text)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CloneAndDeleteChangeTheList()
         FreshSettings()
         SavedItem("One", DriveFolder("s"), DriveFolder("b"))

@@ -100,6 +100,57 @@ Friend Module Program
     End Sub
 
     ''' <summary>
+    ''' Clicks as a user would and answers the dialogs that the click shows, one reply each in turn: a
+    ''' DialogResult closes a message box, a path is typed into a file dialog and accepted, and an
+    ''' Action(Of Form) works one of the program's own dialogs (which is closed if the action fails).
+    ''' Dialogs past the replies are cancelled, so that a test ends instead of waiting.
+    ''' </summary>
+    Public Sub Click(ByVal doClick As Action, ByVal ParamArray replies() As Object)
+        Dim queue As New Queue(replies), answered As New ArrayList, failure As Exception = Nothing
+        Dim t As New Timer
+        t.Interval = 100
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In New ArrayList(Application.OpenForms)
+                                   If Not f.Modal OrElse Not f.Visible OrElse answered.Contains(f) Then Continue For
+                                   answered.Add(f)
+                                   Dim reply As Object = If(queue.Count > 0, queue.Dequeue(), DialogResult.Cancel)
+                                   ' Begun after the tick, so that a dialog that the answer opens is answered in turn.
+                                   f.BeginInvoke(New MethodInvoker(Sub()
+                                                                       Try
+                                                                           If TypeOf reply Is DialogResult Then
+                                                                               f.DialogResult = CType(reply, DialogResult)
+                                                                           ElseIf TypeOf reply Is String Then
+                                                                               FileNameBox(f).Text = CStr(reply)
+                                                                               CType(f.AcceptButton, Button).PerformClick()
+                                                                           Else
+                                                                               CType(reply, Action(Of Form))(f)
+                                                                           End If
+                                                                       Catch ex As Exception
+                                                                           failure = ex
+                                                                           f.Close()
+                                                                       End Try
+                                                                   End Sub))
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            doClick()
+        Finally
+            t.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw New InvalidOperationException("A dialog's answer failed.", failure)
+        Assert.Equal(0, queue.Count)
+    End Sub
+
+    Private Function FileNameBox(ByVal c As Control) As ComboBox
+        For Each child As Control In c.Controls
+            If TypeOf child Is ComboBox AndAlso CType(child, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then Return child
+            If FileNameBox(child) IsNot Nothing Then Return FileNameBox(child)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
     ''' A folder under a one-letter root folder, which the code takes for a drive.
     ''' </summary>
     Public Function DriveFolder(ByVal drive As String) As String

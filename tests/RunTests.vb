@@ -97,6 +97,11 @@ Public Class RunTests
             Assert.Equal("saved", File.ReadAllText(Path.Combine(source, "a.txt")))
             Assert.Equal(cBackupItem.eActionType.Backup, bi.ActionType)
             Assert.False(bi.KeepPath)
+            ' An item set to Restore afterwards stays a Restore after its run.
+            frm.cmnuActionTypeRestore.PerformClick()
+            Assert.Equal(cBackupItem.eActionType.Restore, bi.ActionType)
+            bi.BackupNow()
+            Assert.Equal(cBackupItem.eActionType.Restore, bi.ActionType)
         Finally
             ExitMain()
         End Try
@@ -108,12 +113,22 @@ Public Class RunTests
             Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
             File.WriteAllText(Path.Combine(source, "here.txt"), "here")
             File.WriteAllText(Path.Combine(destination, "there.txt"), "there")
+            Directory.CreateDirectory(Path.Combine(source, "a", "deep"))
+            Directory.CreateDirectory(Path.Combine(destination, "b", "deep"))
+            File.WriteAllText(Path.Combine(source, "a", "deep", "a.txt"), "a")
+            File.WriteAllText(Path.Combine(destination, "b", "deep", "b.txt"), "b")
             Dim bi As cBackupItem = NewItem(source, destination)
             bi.KeepPath = False
             bi.ActionType = cBackupItem.eActionType.Synchronize
             bi.BackupNow()
             Assert.Equal("here", File.ReadAllText(Path.Combine(destination, "here.txt")))
             Assert.Equal("there", File.ReadAllText(Path.Combine(source, "there.txt")))
+            ' Sub-folders keep their place on the other side, so a second run has nothing to copy.
+            Assert.Equal("a", File.ReadAllText(Path.Combine(destination, "a", "deep", "a.txt")))
+            Assert.Equal("b", File.ReadAllText(Path.Combine(source, "b", "deep", "b.txt")))
+            bi.BackupNow()
+            Assert.Equal(0, bi.FileCollection.Count)
+            Assert.Equal(4, Directory.GetFiles(destination, "*", SearchOption.AllDirectories).Length)
         Finally
             ExitMain()
         End Try

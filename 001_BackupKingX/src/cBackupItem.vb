@@ -678,6 +678,7 @@ TempDone2:
                     BackupWithRestore()
                     If ExecuteRestoreCommandTemporarily Then
                         Me.ActionType = ExecuteRestoreCommandTemporarilyOldActionType
+                        ExecuteRestoreCommandTemporarily = False
                     End If
                 Case eActionType.Synchronize
                     BackupWithSynchronize()
@@ -1151,7 +1152,8 @@ All:
                 Me.DirectoryCount += 1
                 If Not d3.Exists Then d3.Create() : d3.Refresh()
                 d3.Attributes = d2.Attributes
-                TotalLen += HandleSource(FileCollection, d2, DestinationFolder)
+                ' With the path kept, the targets come from the root; without it, from the sub-folder.
+                TotalLen += HandleSource(FileCollection, d2, IIf(Me.KeepPath, DestinationFolder, d3.FullName))
             Next
         End If
         Return TotalLen
@@ -1201,7 +1203,7 @@ All:
                 If Me.KeepPath Then
                     d3 = New DirectoryInfo(Path.Combine(DestinationFolder.Substring(0, 3), d2.FullName.Replace(Me._Destination, "")))
                 Else '計算修正 [ 11.18.2005 ]
-                    d3 = New DirectoryInfo(d2.FullName.Replace(Me._Destination, DestinationFolder))
+                    d3 = New DirectoryInfo(Path.Combine(DestinationFolder, d2.Name))
                 End If
                 If Not d3.Exists Then
                     Me.DirectoryCount += 1
@@ -1209,7 +1211,7 @@ All:
                     If Not d3.Exists Then d3.Create() : d3.Refresh()
                     d3.Attributes = d2.Attributes
                 End If
-                TotalLen += HandleDestination(FileCollection, d2, DestinationFolder)
+                TotalLen += HandleDestination(FileCollection, d2, IIf(Me.KeepPath, DestinationFolder, d3.FullName))
             Next
         End If
         Return TotalLen

@@ -402,6 +402,7 @@ Partial Public Class frmMain
             cmnuStopAction.Enabled = False
             cmnuActionType.Visible = False
         Else
+            cmnuActionType.Visible = True
             For Each itm In col
                 aBI = CType(itm.Tag, cBackupItem)
                 If aBI IsNot Nothing Then

@@ -109,7 +109,8 @@ Partial Public Class frmMain
             tbbDeleteItem.Enabled = Not bit
             tbbCloneItem.Enabled = Not bit
             If Not bit Then
-                Me.SetMsg("[" & CType(lvMain.SelectedItems.Item(0).Tag, cBackupItem).Name & "]--" & CType(lvMain.CheckedItems.Item(0).Tag, cBackupItem).Source & "  " & Now())
+                bi = CType(lvMain.Items.Item(e.Index).Tag, cBackupItem)
+                Me.SetMsg("[" & bi.Name & "]--" & bi.Source & "  " & Now())
             End If
 
         End If

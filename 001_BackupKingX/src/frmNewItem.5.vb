@@ -290,10 +290,12 @@ Partial Public Class frmNewItem
 		
 		txtHour.Text = GetSetting(Application.ProductName, "Config-NewItem", "Hour", txtHour.Text)
 		txtMinute.Text = GetSetting(Application.ProductName, "Config-NewItem", "Minute", txtMinute.Text)
-		' The saved values are applied after LoadItemToOCX, so they override the FreqWeek and
-		' ActionType that LoadItemToOCX loaded from the item.
-		cbFreqWeek.SelectedIndex = CInt(GetSetting(Application.ProductName, "Config-NewItem", "FreqWeek", CStr(cbFreqWeek.SelectedIndex)))
-		cbActionType.SelectedIndex = CInt(GetSetting(Application.ProductName, "Config-NewItem", "ActionType", CStr(cbActionType.SelectedIndex)))
+		' A new item takes the last new item's FreqWeek and ActionType; an item being edited keeps
+		' its own.
+		If BackupItem.IsNewItem Then
+			cbFreqWeek.SelectedIndex = CInt(GetSetting(Application.ProductName, "Config-NewItem", "FreqWeek", CStr(cbFreqWeek.SelectedIndex)))
+			cbActionType.SelectedIndex = CInt(GetSetting(Application.ProductName, "Config-NewItem", "ActionType", CStr(cbActionType.SelectedIndex)))
+		End If
 		' With BINDUSB set, the fourth action type (index 3) is removed from the list.
 		If BINDUSB AndAlso cbActionType.Items.Count = 4 Then cbActionType.Items.RemoveAt(3)
 		Call AddButtonEvent()
@@ -509,6 +511,8 @@ Partial Public Class frmNewItem
 			txtMaxFileLenToDeny.Text = CStr(CDbl(CStr(.MaxFileLenToDeny)) \ 1024)
 			lblCreateTime.Text = "CreateTime: " & .CreateTime
 			chkAutoAdjustFileReserveOldCopy.Checked = .AutoAdjustFileReserveOldCopy
+			chkDynamicSource.Checked = .DynamicSource
+			chkDynamicDestination.Checked = .DynamicDestination
 			Dim sshedule As String
 			Dim sallow As String
 			Dim sdeny As String
@@ -549,6 +553,10 @@ Partial Public Class frmNewItem
 					End If
 				Next
 				
+				' The editor is reused: the last item's days are cleared first.
+				For i = 0 To lstDate.Items.Count - 1
+					lstDate.SetItemChecked(i, False)
+				Next
 				For i = 0 To aa.Length - 1 Step 2
 					lstDate.SetItemChecked(CInt(aa(i)), True)
 				Next
