@@ -63,13 +63,73 @@ Public Class RegistryTests
         Finally
             ExitMain()
         End Try
-        ' Saved at exit, listed again at the next start.
+        ' Saved at exit, listed again at the next start; renamed there, only the new name comes back.
         frm = StartMain(False)
         Try
-            Assert.Equal("1.Item", frm.mnuRegistryBackup.MenuItems(frm.mnuRegItemStart.Index + 1).Text)
+            Dim entry As MenuItem = frm.mnuRegistryBackup.MenuItems(frm.mnuRegItemStart.Index + 1)
+            Assert.Equal("1.Item", entry.Text)
+            Click(AddressOf entry.PerformClick, DialogResult.Yes, New Action(Of Form)(Sub(f)
+                                                                                          CType(f, frmNewRegItem).txtName.Text = "Renamed"
+                                                                                          CType(f, frmNewRegItem).cmdOK.PerformClick()
+                                                                                      End Sub))
+        Finally
+            ExitMain()
+        End Try
+        frm = StartMain(False)
+        Try
+            Assert.Equal(1, cRegBackupItem.RegBackupCollecion.Count)
+            Assert.Equal("1.Renamed", frm.mnuRegistryBackup.MenuItems(frm.mnuRegItemStart.Index + 1).Text)
         Finally
             ExitMain()
             Registry.CurrentUser.DeleteSubKeyTree(Key, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewRegistryItemsTakeTheOptionsValues()
+        Dim frm As frmMain = StartMain()
+        Try
+            frm.g_RegStartBackup = True
+            frm.g_RegEnable = False
+            frm.g_RegOverWrite = False
+            frm.g_RegDeadline = 7
+            Dim shown As String = Nothing
+            Click(AddressOf frm.mnuNewRegItem.PerformClick, New Action(Of Form)(Sub(f)
+                                                                                    Dim dlg As frmNewRegItem = CType(f, frmNewRegItem)
+                                                                                    shown = dlg.chkStartBackup.Checked & " " & dlg.chkEnable.Checked & " " & dlg.chkOverWrite.Checked & " " & dlg.txtDeadline.Text
+                                                                                    dlg.cmdCancel.PerformClick()
+                                                                                End Sub))
+            Assert.Equal("True False False 7", shown)
+            frm.AddRegItemFromKey("HKEY_CURRENT_USER\Software\BkxOptionsTest")
+            Dim item As cRegBackupItem = CType(cRegBackupItem.RegBackupCollecion(0), cRegBackupItem)
+            Assert.Equal("True False False 7", item.StartBackup & " " & item.Enable & " " & item.OverWrite & " " & item.Deadline)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EveryOtherCycleStillRunsPastTwoHundredFiftyFiveCycles()
+        Dim frm As frmMain = StartMain()
+        Try
+            If Now.Second > 57 Then Threading.Thread.Sleep(3000)
+            Dim r As New cRegBackupItem(New RichTextBox)
+            r.Name = "Cycles"
+            r.Key = "HKEY_CURRENT_USER\Software\BkxCycleTest"
+            r.IsRegNewItem = False
+            r.Schedule = (Weekday(Now) - 1) & "|" & Now.ToString("HH:mm")
+            r.FreqWeek = 1
+            ' One day/time pair is one cycle a tick: 300 ticks are 300 cycles.
+            r.FreqWeekCount = 300
+            frm.AddRegItemToMenu(r)
+            Dim tick As Reflection.MethodInfo = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            For Each runs As Boolean In New Boolean() {False, True}
+                r.rtbLog.Clear()
+                tick.Invoke(frm.tmrRegItem, New Object() {EventArgs.Empty})
+                Assert.Equal(runs, r.rtbLog.Text.Contains("Start Backup Registry[Cycles]"))
+            Next
+        Finally
+            ExitMain()
         End Try
     End Sub
 

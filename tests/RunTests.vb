@@ -72,6 +72,15 @@ Public Class RunTests
                 bi.TimerItem(Nothing)
                 Assert.Equal(CBool(c(1)), bi.IWantToBackup)
             Next
+            ' Every other week, 300 cycles on: the 301st is skipped, the 302nd runs.
+            bi.Schedule = today & "|" & time
+            bi.FreqWeek = 1
+            bi.FreqWeekCount = 300
+            For Each runs As Boolean In New Boolean() {False, True}
+                bi.IWantToBackup = False
+                bi.TimerItem(Nothing)
+                Assert.Equal(runs, bi.IWantToBackup)
+            Next
         Finally
             ExitMain()
         End Try

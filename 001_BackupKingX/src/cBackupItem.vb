@@ -351,7 +351,7 @@ Partial Public Class cBackupItem
             Dim accessBakWeek As Boolean
             Dim CanBack As Boolean
             Dim Day As Short
-            Dim Fre As Byte
+            Dim Fre As Integer
             ' Schedule "7|t1|t2|..." means daily at each HH:mm. Otherwise it is pairs "d|HH:mm"
             ' with d from 0 to 6, and d + 1 is compared with Weekday, where Sunday is 1. For
             ' example, "1|08:30|5|18:00" means Monday 08:30 and Friday 18:00.
@@ -371,7 +371,7 @@ Partial Public Class cBackupItem
                         ' FreqWeek = 1, matches 1 to 6 run, matches 7 to 13 are skipped, and
                         ' matches 14 to 20 run: alternate weeks.
                         Day = CShort(ItemSchedule.Length / 2 * 7)
-                        Fre = CByte(FreqWeekCount \ Day)
+                        Fre = CInt(FreqWeekCount \ Day)
                         If Fre Mod (Me.FreqWeek + 1) = 0 Then
                             CanBack = True
                         End If
@@ -389,7 +389,7 @@ Partial Public Class cBackupItem
                     CanBack = True
                 Else
                     Day = CShort(ItemSchedule.Length / 2)
-                    Fre = CByte(FreqWeekCount \ Day)
+                    Fre = CInt(FreqWeekCount \ Day)
                     If Fre Mod (Me.FreqWeek + 1) = 0 Then
                         CanBack = True
                     End If

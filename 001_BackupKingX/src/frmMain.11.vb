@@ -120,15 +120,26 @@ Partial Public Class frmMain
         For Each itm As cRegBackupItem In cRegBackupItem.RegBackupCollecion
             If itm.Name = strName Then r = itm : Exit For
         Next
-        If r Is Nothing Then r = New cRegBackupItem
+        If r Is Nothing Then r = NewRegItem()
         ' No dialog is shown, so the item is not left marked new (tmrRegItem_Tick stops at one).
         r.Name = strName : r.Key = key : r.IsRegNewItem = False
         ' An item already listed keeps its entry.
         If r.mnuMe Is Nothing Then Me.AddRegItemToMenu(r)
     End Sub
 
+    ''' <summary>
+    ''' A new registry item takes the registry values set in Options.
+    ''' </summary>
+    Private Function NewRegItem() As cRegBackupItem
+        NewRegItem = New cRegBackupItem
+        NewRegItem.StartBackup = g_RegStartBackup
+        NewRegItem.Enable = g_RegEnable
+        NewRegItem.OverWrite = g_RegOverWrite
+        NewRegItem.Deadline = g_RegDeadline
+    End Function
+
     Private Sub mnuNewRegItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewRegItem.Click
-        Dim r As New cRegBackupItem()
+        Dim r As cRegBackupItem = NewRegItem()
         Dim result As DialogResult
         If g_frmNewRegItem Is Nothing Then
             g_frmNewRegItem = New frmNewRegItem(r)
@@ -190,6 +201,8 @@ Partial Public Class frmMain
 
                 If result = DialogResult.Cancel Then Return '返回进行其他操作，比如继续添加注册表key
 
+                ' The file is keyed by name: a rename deletes the old one.
+                If r.Name <> key AndAlso File.Exists(Path.Combine(g_RegFolder, key & ".xml")) Then File.Delete(Path.Combine(g_RegFolder, key & ".xml"))
                 If mnuSaveDataInTime.Checked Then r.SerializeMe(Path.Combine(g_RegFolder, r.Name & ".xml"))
             End If
         End If
@@ -286,9 +299,8 @@ Partial Public Class frmMain
                         backup = True
                     Else
                         ' Daily cycle length is (fields / 2 * 7) matching ticks. For example 3
-                        ' fields give 10.5, and CInt rounds it to 10. circleCount is a Byte, so a
-                        ' quotient above 255 throws OverflowException.
-                        Dim daysPerCircle As Int16, circleCount As Byte
+                        ' fields give 10.5, and CInt rounds it to 10.
+                        Dim daysPerCircle As Int16, circleCount As Integer
                         daysPerCircle = CInt(cc.Length / 2 * 7)
                         circleCount = r.FreqWeekCount \ daysPerCircle
                         ' FreqWeek + 1 is the cycle stride. For example FreqWeek = 1 with
@@ -314,7 +326,7 @@ Partial Public Class frmMain
                 If r.FreqWeek = eFreqWeek.FQOnce Then
                     If sub_backup Then backup = True
                 Else
-                    Dim daysPerCircle As Int16, circleCount As Byte
+                    Dim daysPerCircle As Int16, circleCount As Integer
                     ' Cycle length is the number of day/time pairs. For example 6 fields give 3.
                     daysPerCircle = CInt(cc.Length / 2)
                     circleCount = r.FreqWeekCount \ daysPerCircle
