@@ -11,6 +11,16 @@ Public Class RunTests
         NewItem.IsNewItem = False
     End Function
 
+    ''' <summary>
+    ''' Starts the program with one saved item, its path not kept, and returns the item it lists.
+    ''' </summary>
+    Private Function StartWithItem(ByVal source As String, ByVal destination As String) As cBackupItem
+        Dim bi As cBackupItem = NewItem(source, destination)
+        bi.KeepPath = False
+        SaveItem(bi)
+        Return CType(StartMain(False).lvMain.Items(0).Tag, cBackupItem)
+    End Function
+
     Private Sub Write(ByVal file As String, ByVal text As String, ByVal time As Date)
         IO.File.WriteAllText(file, text)
         IO.File.SetLastWriteTime(file, time)
@@ -59,6 +69,36 @@ Public Class RunTests
     End Sub
 
     <Fact>
+    Public Sub RunOnItsOwnThreadEndsAndHidesTheProgressWindow()
+        FreshSettings()
+        Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
+        For i As Integer = 1 To 200
+            File.WriteAllText(Path.Combine(source, i & ".txt"), CStr(i))
+        Next
+        Dim bi As cBackupItem = StartWithItem(source, destination)
+        Dim frm As frmMain = g_frmMain
+        Try
+            ' The progress window shows while the main window is in the tray.
+            frm.cmnuHideMain.PerformClick()
+            frm.cmnuShowProgressBar.PerformClick()
+            Assert.True(g_frmProgress.Visible)
+            ' A hang, of the run or of the windows' thread, ends the test process instead of stalling CI.
+            Using watchdog As New Threading.Timer(Sub(state) Environment.FailFast("The run on its own thread hangs."), Nothing, 60000, Threading.Timeout.Infinite)
+                frm.StartBackupWithItem(bi)
+                Dim until As Date = Now.AddSeconds(30)
+                Do
+                    Pump(100)
+                Loop Until (bi.LastTime <> "" AndAlso Not bi.IsBackuping AndAlso Not g_frmProgress.Visible) OrElse Now > until
+            End Using
+            Assert.False(bi.IsBackuping)
+            Assert.False(g_frmProgress.Visible)
+            Assert.Equal(200, Directory.GetFiles(destination).Length)
+        Finally
+            ExitMain()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SchedulesFlagTheItemOnlyOnTheirDayAndTime()
         StartMain()
         Try
@@ -91,12 +131,9 @@ Public Class RunTests
         FreshSettings()
         Dim source As String = DriveFolder("s"), destination As String = DriveFolder("b")
         File.WriteAllText(Path.Combine(destination, "a.txt"), "saved")
-        Dim bi As cBackupItem = NewItem(source, destination)
-        bi.KeepPath = False
-        SaveItem(bi)
-        Dim frm As frmMain = StartMain(False)
+        Dim bi As cBackupItem = StartWithItem(source, destination)
+        Dim frm As frmMain = g_frmMain
         Try
-            bi = CType(frm.lvMain.Items(0).Tag, cBackupItem)
             frm.lvMain.Items(0).Selected = True
             frm.mnuExecuteRestoreCommandTemporarily.PerformClick()
             Dim until As Date = Now.AddSeconds(20)

@@ -174,7 +174,7 @@ Partial Public Class cBackupItem
         Set(ByVal Value As String)
             _Source = Value
             ' Whenever lviMe is set, g_frmMain must be set too, for its column index.
-            If lviMe IsNot Nothing Then lviMe.SubItems.Item(g_frmMain.chSource.Index).Text = _Source
+            If lviMe IsNot Nothing Then OnUIThread(Sub() lviMe.SubItems.Item(g_frmMain.chSource.Index).Text = _Source)
         End Set
     End Property
     Public Property LastTime() As String
@@ -183,7 +183,7 @@ Partial Public Class cBackupItem
         End Get
         Set(ByVal Value As String)
             _LastTime = Value
-            If lviMe IsNot Nothing Then lviMe.SubItems.Item(g_frmMain.chLastTime.Index).Text = _LastTime
+            If lviMe IsNot Nothing Then OnUIThread(Sub() lviMe.SubItems.Item(g_frmMain.chLastTime.Index).Text = _LastTime)
         End Set
     End Property
     Public Property NextTime() As String
@@ -192,7 +192,7 @@ Partial Public Class cBackupItem
         End Get
         Set(ByVal Value As String)
             _NextTime = Value
-            If lviMe IsNot Nothing Then lviMe.SubItems.Item(g_frmMain.chNextTime.Index).Text = _NextTime
+            If lviMe IsNot Nothing Then OnUIThread(Sub() lviMe.SubItems.Item(g_frmMain.chNextTime.Index).Text = _NextTime)
         End Set
     End Property
     Public Property ActionType() As eActionType
@@ -201,7 +201,7 @@ Partial Public Class cBackupItem
         End Get
         Set(ByVal Value As eActionType)
             _ActionType = Value
-            If lviMe IsNot Nothing Then lviMe.SubItems.Item(g_frmMain.chActionType.Index).Text = System.Enum.GetName(GetType(eActionType), _ActionType)
+            If lviMe IsNot Nothing Then OnUIThread(Sub() lviMe.SubItems.Item(g_frmMain.chActionType.Index).Text = System.Enum.GetName(GetType(eActionType), _ActionType))
         End Set
     End Property
     Public Property Destination() As String
@@ -210,7 +210,7 @@ Partial Public Class cBackupItem
         End Get
         Set(ByVal Value As String)
             _Destination = Value
-            If lviMe IsNot Nothing Then lviMe.SubItems(g_frmMain.chDestination.Index).Text = _Destination
+            If lviMe IsNot Nothing Then OnUIThread(Sub() lviMe.SubItems(g_frmMain.chDestination.Index).Text = _Destination)
         End Set
     End Property
 
@@ -268,13 +268,13 @@ Partial Public Class cBackupItem
             _IsBackuping = Value
             If lviMe Is Nothing Then Exit Property
             If _IsBackuping Then
-                lviMe.ImageIndex = eLvImageIndex.Backuping
+                OnUIThread(Sub() lviMe.ImageIndex = eLvImageIndex.Backuping)
             Else
                 ProcessingFilename = ""
                 ' A finished run leaves SourceSize at 1, the same starting value BackupWithBackup
                 ' uses.
                 SourceSize = 1
-                lviMe.ImageIndex = eLvImageIndex.Normal
+                OnUIThread(Sub() lviMe.ImageIndex = eLvImageIndex.Normal)
             End If
         End Set
     End Property
@@ -665,12 +665,14 @@ TempDone2:
             Me.IsBackuping = True
             Me._StopAction = False
             Me._PauseAction = False
-            g_frmMain.sbpAction.Text = "[" & _Name & MyResources.GetString("ResStr001")
-            If Me.rtbLog IsNot Nothing Then Me.rtbLog.Clear()
-            If Me.lviMe IsNot Nothing Then lviMe.SubItems(g_frmMain.chProgressBar.Index).Text = "0%"
-            g_frmMain.pValue = 0
-            g_frmProgress.pbProgress.Value = 0
-            g_frmProgress.SetMyTip(MyResources.GetString("ResStr002"))
+            OnUIThread(Sub()
+                           g_frmMain.sbpAction.Text = "[" & _Name & MyResources.GetString("ResStr001")
+                           If Me.rtbLog IsNot Nothing Then Me.rtbLog.Clear()
+                           If Me.lviMe IsNot Nothing Then lviMe.SubItems(g_frmMain.chProgressBar.Index).Text = "0%"
+                           g_frmMain.pValue = 0
+                           g_frmProgress.pbProgress.Value = 0
+                           g_frmProgress.SetMyTip(MyResources.GetString("ResStr002"))
+                       End Sub)
             Select Case Me.ActionType
                 Case eActionType.Backup
                     BackupWithBackup()
@@ -720,8 +722,10 @@ TempDone4:
             Me.IsBackuping = False
             Me._StopAction = False
             Me._PauseAction = False
-            g_frmMain.sbpAction.Text = "[" & _Name & MyResources.GetString("ResStr007")
-            g_frmProgress.Visible = False
+            OnUIThread(Sub()
+                           g_frmMain.sbpAction.Text = "[" & _Name & MyResources.GetString("ResStr007")
+                           g_frmProgress.Visible = False
+                       End Sub)
         End Try
     End Sub
     Private Sub BackupWithBackup()
@@ -734,7 +738,7 @@ TempDone4:
         '	sbpMsg.Text,Listview Item,SysIcon的Msg
         Me.DirectoryCount = 0
         ''顯示在狀態的播放時間
-        g_frmMain.SetMsg(MyResources.GetString("ResStr008") & Now())
+        OnUIThread(Sub() g_frmMain.SetMsg(MyResources.GetString("ResStr008") & Now()))
         Dim fi, fi2 As FileInfo
         Dim TempTimeSpan As TimeSpan
         Dim temp As Double
@@ -810,8 +814,11 @@ TempDone4:
         If g_frmMain.SysIcon IsNot Nothing Then
             g_frmMain.SysIcon.UpdateTooltip(MyResources.GetString("ResStr011") & _Name & Environment.NewLine & MyResources.GetString("ResStr012") & DirectoryCount & MyResources.GetString("ResStr013") & Me.FileCollection.Count & MyResources.GetString("ResStr014") & Me.SourceSize \ 1024 & "KB/ 0%" & Environment.NewLine & Me.EstimationTimeString)
         End If
-        g_frmMain.SetMsg(Me.FileCollection.Count & MyResources.GetString("ResStr015") & Me.DirectoryCount & MyResources.GetString("ResStr016") & (Me.SourceSize \ 1024) & MyResources.GetString("ResStr030") & Date.Now)
-        g_frmProgress.SetMyTip("[" & _Name & "]" & g_frmMain.sbpMsg.Text)
+        Dim msg As String = Me.FileCollection.Count & MyResources.GetString("ResStr015") & Me.DirectoryCount & MyResources.GetString("ResStr016") & (Me.SourceSize \ 1024) & MyResources.GetString("ResStr030") & Date.Now
+        OnUIThread(Sub()
+                       g_frmMain.SetMsg(msg)
+                       g_frmProgress.SetMyTip("[" & _Name & "]" & g_frmMain.sbpMsg.Text)
+                   End Sub)
         Me.LogTitle.Append(New String("=", 20) & "以下為檔案列表" & New String("=", 20))
         PrintTortbLog(Environment.NewLine & Me.LogTitle.ToString, eRtbLogColor.MsgColor, rtbLog)
         Me.LogString.Append(Environment.NewLine & Me.LogTitle.ToString)
@@ -994,7 +1001,7 @@ EndFunction:
         Dim fi2 As FileInfo
         Me.DirectoryCount = 0
         ''顯示在狀態的播放時間
-        g_frmMain.SetMsg(MyResources.GetString("ResStr008") & Date.Now)
+        OnUIThread(Sub() g_frmMain.SetMsg(MyResources.GetString("ResStr008") & Date.Now))
         ''檢查會不會被備份正確
         Me.AllowPattern = Me.FormatAllow.Split(CChar("|"))
         Me.DenyPattern = Me.FormatDeny.Split(CChar("|"))
@@ -1071,8 +1078,11 @@ EndFunction:
             Me.LogTitle.Append("總共有" & Me.FileCollection.Count & "個檔案進入排程--總容量為" & (Me.SourceSize \ 1024) & "KB" & Environment.NewLine)
             Me.LogTitle.Append(Me.EstimationTimeString & Environment.NewLine)
             If g_frmMain.SysIcon IsNot Nothing Then g_frmMain.SysIcon.UpdateTooltip(MyResources.GetString("ResStr018") & _Name & Environment.NewLine & MyResources.GetString("ResStr019") & Me.FileCollection.Count & MyResources.GetString("ResStr014") & Me.SourceSize \ 1024 & "KB/ 0%" & Environment.NewLine & Me.EstimationTimeString)
-            g_frmMain.SetMsg(Me.FileCollection.Count & MyResources.GetString("ResStr015") & Me.DirectoryCount & MyResources.GetString("ResStr016") & (Me.SourceSize \ 1024) & MyResources.GetString("ResStr030") & Date.Now)
-            g_frmProgress.SetMyTip("[" & _Name & "] " & g_frmMain.sbpMsg.Text)
+            Dim msg As String = Me.FileCollection.Count & MyResources.GetString("ResStr015") & Me.DirectoryCount & MyResources.GetString("ResStr016") & (Me.SourceSize \ 1024) & MyResources.GetString("ResStr030") & Date.Now
+            OnUIThread(Sub()
+                           g_frmMain.SetMsg(msg)
+                           g_frmProgress.SetMyTip("[" & _Name & "] " & g_frmMain.sbpMsg.Text)
+                       End Sub)
             Me.LogTitle.Append(New String("=", 20) & "以下為檔案列表" & New String("=", 20)) : PrintTortbLog(Environment.NewLine & Me.LogTitle.ToString, eRtbLogColor.MsgColor, rtbLog) : Me.LogString.Append(Environment.NewLine & Me.LogTitle.ToString) : Me.LogTitleLength = Me.LogTitle.Length : Me.LogTitle = Nothing
             ''開始備份檔案( for fi ---> Try --->if msgcopyfile)
             Me.StartCopyFile()
@@ -1356,6 +1366,14 @@ Exclude:
     <XmlIgnoreAttribute()> Public Shared MsgColor As Color = Color.Green
     <XmlIgnoreAttribute()> Public Shared TextColor As Color = Color.Black
     ''' <summary>
+    ''' A run on its own thread changes the windows (the list row, the status bar, the progress
+    ''' window) through the main form's thread, which made them.
+    ''' </summary>
+    Private Shared Sub OnUIThread(ByVal work As MethodInvoker)
+        If g_frmMain.InvokeRequired Then g_frmMain.BeginInvoke(work) Else work()
+    End Sub
+
+    ''' <summary>
     ''' Copies every queued pair. Hashtable key order is not the order files were found. A failing
     ''' file is reported and the loop goes on. Attributes are copied only when MotoFileCopy returns
     ''' True.
@@ -1398,12 +1416,14 @@ Exclude:
             End Try
         Next
         If Not Me._StopAction Then
-            g_frmProgress.lblProgress.Text = "100 %"
-            g_frmMain.pValue = 100
-            g_frmProgress.pbProgress.Value = 100
-            If Me.lviMe IsNot Nothing Then lviMe.SubItems(g_frmMain.chProgressBar.Index).Text = "100 %"
+            OnUIThread(Sub()
+                           g_frmProgress.lblProgress.Text = "100 %"
+                           g_frmMain.pValue = 100
+                           g_frmProgress.pbProgress.Value = 100
+                           If Me.lviMe IsNot Nothing Then lviMe.SubItems(g_frmMain.chProgressBar.Index).Text = "100 %"
+                       End Sub)
         End If
-        g_frmProgress.Hide()
+        OnUIThread(AddressOf g_frmProgress.Hide)
         ' Paused seconds are excluded from the rate. For example, a 10-minute run with 120 s
         ' paused records 8 minutes for this size, which feeds the next estimate.
         Me.EstimationBackupTicks = ((Date.Now - StartBackupTime) - New TimeSpan(0, 0, Me.PauseSecond)).Ticks
