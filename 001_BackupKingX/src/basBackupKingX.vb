@@ -536,6 +536,14 @@ Module basBackupKingX
             Throw New Exception
         End Try
     End Sub
+    ''' <summary>
+    ''' A run on its own thread changes the windows (the list row, the status bar, the progress
+    ''' window, the tray icon) through the main form's thread, which made them; later, in order.
+    ''' </summary>
+    Public Sub OnUIThread(ByVal work As MethodInvoker)
+        If g_frmMain IsNot Nothing AndAlso g_frmMain.InvokeRequired Then g_frmMain.BeginInvoke(work) Else work()
+    End Sub
+
     Public Sub ShowCritical(ByVal prompt As String, Optional ByVal title As String = "")
         MessageBox.Show(prompt, IIf(title = "", Application.ProductName, title), MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub

@@ -1366,14 +1366,6 @@ Exclude:
     <XmlIgnoreAttribute()> Public Shared MsgColor As Color = Color.Green
     <XmlIgnoreAttribute()> Public Shared TextColor As Color = Color.Black
     ''' <summary>
-    ''' A run on its own thread changes the windows (the list row, the status bar, the progress
-    ''' window) through the main form's thread, which made them.
-    ''' </summary>
-    Private Shared Sub OnUIThread(ByVal work As MethodInvoker)
-        If g_frmMain.InvokeRequired Then g_frmMain.BeginInvoke(work) Else work()
-    End Sub
-
-    ''' <summary>
     ''' Copies every queued pair. Hashtable key order is not the order files were found. A failing
     ''' file is reported and the loop goes on. Attributes are copied only when MotoFileCopy returns
     ''' True.

@@ -34,34 +34,24 @@ Public Class clsSysTrayIcon
         m_Icon.Visible = False
     End Sub
 
-    ''' <summary>
-    ''' A run calls from its own thread; the icon is then changed on the main form's thread, later.
-    ''' </summary>
-    Private Function HandedToUIThread(ByVal work As [Delegate], ByVal ParamArray args() As Object) As Boolean
-        If g_frmMain Is Nothing OrElse Not g_frmMain.InvokeRequired Then Return False
-        g_frmMain.BeginInvoke(work, args)
-        Return True
-    End Function
-
     Public Sub UpdateIcon(ByVal icon As Icon)
-        If HandedToUIThread(New Action(Of Icon)(AddressOf UpdateIcon), icon) Then Return
-        m_Icon.Icon = icon
+        OnUIThread(Sub() m_Icon.Icon = icon)
     End Sub
 
     ''' <summary>
     ''' A tray tip holds at most 63 characters.
     ''' </summary>
     Public Sub UpdateTooltip(ByVal text As String)
-        If HandedToUIThread(New Action(Of String)(AddressOf UpdateTooltip), text) Then Return
         If text Is Nothing Then text = ""
-        m_Icon.Text = Microsoft.VisualBasic.Left(text, 63)
+        OnUIThread(Sub() m_Icon.Text = Microsoft.VisualBasic.Left(text, 63))
     End Sub
 
     Public Sub ShowBalloon(ByVal title As String, ByVal iconType As eIconType, ByVal text As String, ByVal milliseconds As Integer)
-        If HandedToUIThread(New Action(Of String, eIconType, String, Integer)(AddressOf ShowBalloon), title, iconType, text, milliseconds) Then Return
         Dim tipIcon() As ToolTipIcon = {ToolTipIcon.None, ToolTipIcon.Info, ToolTipIcon.Warning, ToolTipIcon.Error}
-        If Not m_Icon.Visible Then Exit Sub
-        m_Icon.ShowBalloonTip(milliseconds, title, text, tipIcon(iconType))
+        OnUIThread(Sub()
+                       If Not m_Icon.Visible Then Exit Sub
+                       m_Icon.ShowBalloonTip(milliseconds, title, text, tipIcon(iconType))
+                   End Sub)
     End Sub
 
     Private Sub m_Icon_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles m_Icon.DoubleClick
