@@ -99,10 +99,13 @@ Public Class WizardTests
             Dim wiz As frmWizard = OpenWizard(main)
             wiz.txtName.Text = Path.GetFileName(WorkDir)
             wiz.cmdNext.PerformClick()
+            ' The typed source opens ticked; the tick of another folder is added to it, and an
+            ' unticked sibling keeps their parent half-ticked.
+            DriveFolder("s")
+            wiz.txtSource.Text = a
             WhenShown(Function(f)
                           Dim frm As frmSource = TryCast(f, frmSource)
                           If frm Is Nothing Then Return False
-                          Tick(frm.tvsource, a)
                           Tick(frm.tvsource, b)
                           frm.cmdOK.PerformClick()
                           Return True
@@ -110,7 +113,7 @@ Public Class WizardTests
             wiz.cmdSelectSource.PerformClick()
             Dim sources() As String = wiz.txtSource.Text.Split("|"c)
             Array.Sort(sources)
-            Dim expected() As String = {"/s\" & Path.GetFileName(a), "/s\" & Path.GetFileName(b)}
+            Dim expected() As String = {a, b}
             Array.Sort(expected)
             Assert.Equal(expected, sources)
             wiz.cmdNext.PerformClick()

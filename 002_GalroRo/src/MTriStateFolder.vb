@@ -382,11 +382,11 @@ Public Class MTriStateFolder
 
         SetTreeNodeState(AddTreeNode_Result, eCheckBoxState)
         ' Keys are compared in the form GetCheckedPath returns. The drive's separator and the
-        ' tree's ("\\" on Windows, "/\" under Mono) become one, and with
-        ' ShowComputer the root text plus separator is removed. For example, "我的電腦\C:\\Windows"
-        ' becomes "C:\Windows".
+        ' tree's ("\\" on Windows, "/\" under Mono) become one, with ShowComputer the root text
+        ' plus separator is removed, and the tree's separator becomes the system's. For example,
+        ' "我的電腦\C:\\Windows" becomes "C:\Windows", and "我的電腦\/\usr\lib" under Mono "/usr/lib".
         If HasSelectedFolder IsNot Nothing AndAlso _
-            HasSelectedFolder.ContainsKey(IIf(ShowComputer, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.Nodes(0).Text & Me.PathSeparator, "").ToString, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).ToString)) Then
+            HasSelectedFolder.ContainsKey(IIf(ShowComputer, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.Nodes(0).Text & Me.PathSeparator, "").Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString)) Then
             SetTreeNodeState(AddTreeNode_Result, eCheckBoxState.Checked)
         Else
             ' The state passed in survives only when HasSelectedFolder is set and no key matches.
@@ -397,7 +397,7 @@ Public Class MTriStateFolder
                     ' A node counts as an ancestor of a selected key when its path occurs inside
                     ' that key plus a trailing separator. For example, "C:\Data" is found in
                     ' "C:\Data\Sub\", so the node gets Indeterminate.
-                    If ss.IndexOf(IIf(ShowComputer, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.Nodes(0).Text & Me.PathSeparator, "").ToString, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).ToString)) <> -1 Then
+                    If ss.IndexOf(IIf(ShowComputer, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.Nodes(0).Text & Me.PathSeparator, "").Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString)) <> -1 Then
                         SetTreeNodeState(AddTreeNode_Result, eCheckBoxState.Indeterminate)
 
                         Exit For
@@ -460,9 +460,10 @@ Public Class MTriStateFolder
 
         ' The path starts one character before the first ":", so the drive letter is kept and any
         ' root text is dropped. For example, "我的電腦\C:\\Windows" gives "C:\\Windows". Under Mono the
-        ' volume separator is the root "/" itself: the path starts there, its "/\" made one.
+        ' volume separator is the root "/" itself: the path starts there, its "/\" made one and its
+        ' "\" made "/".
         Dim sPath As String = dirNode.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar)
-        Dim di As New DirectoryInfo(sPath.Substring(sPath.IndexOf(Path.VolumeSeparatorChar) - IIf(Path.VolumeSeparatorChar = Path.DirectorySeparatorChar, 0, 1)))
+        Dim di As New DirectoryInfo(sPath.Substring(sPath.IndexOf(Path.VolumeSeparatorChar) - IIf(Path.VolumeSeparatorChar = Path.DirectorySeparatorChar, 0, 1)).Replace(Me.PathSeparator, Path.DirectorySeparatorChar))
         For Each dChild As DirectoryInfo In di.GetDirectories()
             ' These system folders are skipped and never listed.
             If dChild.Name = "System Volume Information" Then Continue For
@@ -493,7 +494,7 @@ Public Class MTriStateFolder
         Next
         ' Substring(1) drops the leading separator that PrintFile puts before each path. When
         ' nothing is checked, the function returns Nothing.
-        If sb.Length Then Return IIf(ShowComputer, sb.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.Nodes(0).Text & Me.PathSeparator, "").ToString.Substring(1), sb.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).ToString.Substring(1))
+        If sb.Length Then Return IIf(ShowComputer, sb.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.Nodes(0).Text & Me.PathSeparator, "").Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString.Substring(1), sb.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString.Substring(1))
         Return GetCheckedPath_Result
     End Function
 
