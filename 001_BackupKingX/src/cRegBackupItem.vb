@@ -150,11 +150,14 @@ Public Class cRegBackupItem
                Filename, FileMode.Create)
 
             '序列化对象,并将结果写入文件
-            ser.Serialize(fs, Item)
-            fs.Close()
+            Try
+                ser.Serialize(fs, Item)
+            Finally
+                fs.Close()
+            End Try
 
         Catch ex As Exception
-            Return True
+            Return False
         End Try
 
         Return True
@@ -175,8 +178,12 @@ Public Class cRegBackupItem
         Dim fs As New FileStream( _
            Filename, FileMode.Open)
 
-        Dim Item As cRegBackupItem = CType(ser.Deserialize(fs), cRegBackupItem)
-        fs.Close()
+        Dim Item As cRegBackupItem
+        Try
+            Item = CType(ser.Deserialize(fs), cRegBackupItem)
+        Finally
+            fs.Close()
+        End Try
 
         Return Item
     End Function
@@ -201,11 +208,14 @@ Public Class cRegBackupItem
                Filename, FileMode.Create)
 
             '序列化对象,并将结果写入文件
-            ser.Serialize(fs, Me)
-            fs.Close()
+            Try
+                ser.Serialize(fs, Me)
+            Finally
+                fs.Close()
+            End Try
 
         Catch ex As Exception
-            Return True
+            Return False
         End Try
 
         Return True
