@@ -263,6 +263,12 @@ Public Class ItemTests
             Assert.Equal("C", frm.lvMain.Items(0).Text)
             frm.cmdViewBackup.PerformClick()
             Assert.Equal(2, frm.lvMain.Items.Count)
+            ' Delete All deletes hidden items too, so a hidden running one turns it off.
+            Dim hidden As cBackupItem = cBackupItem.BackupCollecion.Cast(Of cBackupItem).First(Function(bi) bi.Name = "C")
+            hidden.IsBackuping = True
+            GetType(MenuItem).GetMethod("OnPopup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.mnuAction, New Object() {EventArgs.Empty})
+            Assert.False(frm.mnuDeleteAllItem.Enabled)
+            hidden.IsBackuping = False
             ClickColumn(frm.lvMain, 0)
             Assert.Equal("A", frm.lvMain.Items(0).Text)
             ClickColumn(frm.lvMain, 0)

@@ -363,9 +363,8 @@ Partial Public Class frmMain
         End If
 
         ' hasRunning carries over from the selection. A running selected job, or any running
-        ' visible row, disables Delete All.
-        For Each itm In lvMain.Items
-            aBI = CType(itm.Tag, cBackupItem)
+        ' job, shown or not, disables Delete All.
+        For Each aBI In cBackupItem.BackupCollecion
             If aBI IsNot Nothing Then
                 hasRunning = hasRunning Or aBI.IsBackuping
             End If
