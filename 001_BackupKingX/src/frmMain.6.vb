@@ -292,7 +292,7 @@ Partial Public Class frmMain
         Me.cmdHelp.Anchor = CType(resources.GetObject("cmdHelp.Anchor"), System.Windows.Forms.AnchorStyles)
         Me.cmdHelp.BackgroundImage = CType(resources.GetObject("cmdHelp.BackgroundImage"), System.Drawing.Image)
         Me.cmdHelp.Cursor = System.Windows.Forms.Cursors.Default
-        Me.cmdHelp.Dock = CType(resources.GetObject("cmdHelp.chmk"), System.Windows.Forms.DockStyle)
+        Me.cmdHelp.Dock = CType(resources.GetObject("cmdHelp.Dock"), System.Windows.Forms.DockStyle)
         Me.cmdHelp.Enabled = CBool(resources.GetObject("cmdHelp.Enabled"))
         Me.cmdHelp.FlatStyle = CType(resources.GetObject("cmdHelp.FlatStyle"), System.Windows.Forms.FlatStyle)
         Me.cmdHelp.Font = CType(resources.GetObject("cmdHelp.Font"), System.Drawing.Font)
