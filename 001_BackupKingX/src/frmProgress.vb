@@ -43,8 +43,8 @@ Public Class frmProgress
     Private Sub frmProgress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Ten pixels in from the working area's corner: 1920 wide with a 300-wide form gives Left
         ' 1610.
-        Me.Left = Screen.PrimaryScreen.WorkingArea.Width - Me.Width - 10
-        Me.Top = Screen.PrimaryScreen.WorkingArea.Height - Me.Height - 10
+        Me.Left = Screen.PrimaryScreen.WorkingArea.Right - Me.Width - 10
+        Me.Top = Screen.PrimaryScreen.WorkingArea.Bottom - Me.Height - 10
         Me.lblHide.Left = Me.lblProgress.Left + Me.lblProgress.Width
         Me.ClientSize = New Size(Me.pbProgress.Width + Me.lblProgress.Width + Me.lblHide.Width, Me.pbProgress.Height)
     End Sub
