@@ -15,6 +15,8 @@ Public Class frmRegSoftware
     End Sub
 
     Private Sub cmdStartCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStartCreate.Click
+        Dim SW_WRI As StreamWriter = Nothing
+        Dim SW_BACKUP As StreamWriter = Nothing
         Try
             Dim strOneTimeKey As String
             Dim strInfoFilePath As String
@@ -26,8 +28,8 @@ Public Class frmRegSoftware
                 End If
             End If
             ' Both scripts are rewritten on every run, not appended to.
-            Dim SW_WRI As New StreamWriter(System.IO.Path.Combine(txtDestination.Text, "Restore_Software_Info.bat"), False, System.Text.Encoding.Default)
-            Dim SW_BACKUP As New StreamWriter(System.IO.Path.Combine(txtDestination.Text, "SWBackup_Software_Info.bat"), False, System.Text.Encoding.Default)
+            SW_WRI = New StreamWriter(System.IO.Path.Combine(txtDestination.Text, "Restore_Software_Info.bat"), False, System.Text.Encoding.Default)
+            SW_BACKUP = New StreamWriter(System.IO.Path.Combine(txtDestination.Text, "SWBackup_Software_Info.bat"), False, System.Text.Encoding.Default)
             SW_WRI.WriteLine("Echo Restore Software Info")
             SW_WRI.WriteLine("Echo by ExampleSoft")
             SW_BACKUP.WriteLine("Echo Backup Software Info")
@@ -65,6 +67,8 @@ Public Class frmRegSoftware
         Catch ex As Exception
             ShowCritical(MyResources.GetString("frmRegSoftwareResStr005") & ex.Message, "")
         Finally
+            If SW_WRI IsNot Nothing Then SW_WRI.Close()
+            If SW_BACKUP IsNot Nothing Then SW_BACKUP.Close()
         End Try
     End Sub
 
