@@ -180,12 +180,15 @@ Public Class RegistryTests
         Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(UserShellFolders)
             existed = key IsNot Nothing
         End Using
-        Dim old As Object = ReadValue(UserShellFolders, "Personal")
+        Dim old As Object = ReadValue(UserShellFolders, "Personal"), oldDesktop As Object = ReadValue(UserShellFolders, "Desktop")
         WriteValue(UserShellFolders, "Personal", "/b/Documents")
+        WriteValue(UserShellFolders, "Desktop", "/b/Desktop")
         Dim frm As frmMain = StartMain()
         Dim saved As String = Path.Combine(WorkDir, "folders.reg")
         Dim setPersonal As Action(Of Form) = Sub(f)
                                                  Dim dlg As frmUserFolder = CType(f, frmUserFolder)
+                                                 ' Default has no path for Desktop; the one it has stays.
+                                                 dlg.cmdDefault.PerformClick()
                                                  dlg.cbUserFolder.SelectedItem = "Personal"
                                                  dlg.txtUserFolder.FilePath = WorkDir
                                                  dlg.cmdOK.PerformClick()
@@ -195,11 +198,20 @@ Public Class RegistryTests
             WaitFor(Function() File.Exists(saved) AndAlso File.ReadAllText(saved).Contains("""Personal""=""/b/Documents"""))
             Click(AddressOf frm.mnuSetUserFolderPath.PerformClick, setPersonal)
             Assert.Equal(WorkDir, ReadValue(UserShellFolders, "Personal"))
+            Assert.Equal("/b/Desktop", ReadValue(UserShellFolders, "Desktop"))
+            Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(UserShellFolders)
+                Assert.Equal(RegistryValueKind.ExpandString, key.GetValueKind("AppData"))
+            End Using
             Click(AddressOf frm.mnuRestoreUserFolderPath.PerformClick, DialogResult.Yes, saved, DialogResult.OK)
             WaitFor(Function() "/b/Documents".Equals(ReadValue(UserShellFolders, "Personal")))
         Finally
             ExitMain()
-            If existed Then WriteValue(UserShellFolders, "Personal", old) Else Registry.CurrentUser.DeleteSubKeyTree(UserShellFolders, False)
+            If existed Then
+                WriteValue(UserShellFolders, "Personal", old)
+                WriteValue(UserShellFolders, "Desktop", oldDesktop)
+            Else
+                Registry.CurrentUser.DeleteSubKeyTree(UserShellFolders, False)
+            End If
         End Try
     End Sub
 

@@ -25,7 +25,7 @@ Partial Public Class frmUserFolder
             cbUserFolder.Items.Add(tempRegistryName)
             ' The "" default turns a missing value into an empty string, so later ToString calls
             ' never see Nothing.
-            RegistryName.Add(tempRegistryName, rkRegistryKey.GetValue(tempRegistryName, "").ToString)
+            RegistryName.Add(tempRegistryName, rkRegistryKey.GetValue(tempRegistryName, "", RegistryValueOptions.DoNotExpandEnvironmentNames).ToString)
         Next
         rkRegistryKey.Close()
 
@@ -77,8 +77,10 @@ Partial Public Class frmUserFolder
         Dim tempRegistryName As String
         rkRegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\User Shell Folders")
         For Each tempRegistryName In RegistryName.Keys
-            ' Every name is written back, changed or not.
-            rkRegistryKey.SetValue(tempRegistryName, RegistryName.Item(tempRegistryName).ToString)
+            ' Every name that has a path is written back, changed or not.
+            If RegistryName.Item(tempRegistryName).ToString <> "" Then
+                rkRegistryKey.SetValue(tempRegistryName, RegistryName.Item(tempRegistryName).ToString, RegistryValueKind.ExpandString)
+            End If
         Next
         rkRegistryKey.Close()
         Me.Close()
@@ -91,7 +93,9 @@ Partial Public Class frmUserFolder
             ' invalidates the enumerator and throws.
             For Each tempRegistryName In New ArrayList(RegistryName.Keys)
                 ' Restored values reach the registry only when OK is pressed.
-                RegistryName.Item(tempRegistryName) = DefaultUserFolder.Item(tempRegistryName).ToString
+                If DefaultUserFolder.Item(tempRegistryName).ToString <> "" Then
+                    RegistryName.Item(tempRegistryName) = DefaultUserFolder.Item(tempRegistryName).ToString
+                End If
             Next
         Catch ex As Exception
             ShowCritical("Error occurs : " & ex.Message, "")
