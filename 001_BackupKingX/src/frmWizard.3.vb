@@ -35,7 +35,9 @@ Partial Public Class frmWizard
 				Button.Tag = Nothing
 				' The picture's resource name drops the button name's first three characters:
 				' button "cmdBackup" loads ProductName & ".Backup.gif".
+				Dim oldImage As Image = Button.BackgroundImage
 				Button.BackgroundImage = Bitmap.FromStream(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(Application.ProductName & "." & Button.Name.Substring(3) & ".gif"))
+				If oldImage IsNot Nothing Then oldImage.Dispose()
 
 			Next
 		End If
