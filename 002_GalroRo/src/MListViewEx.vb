@@ -135,10 +135,15 @@ Public Class MListViewEx
                     szf = g.MeasureString(Me.EmptyMsg, m_MsgFont)
                     sz.Height = szf.ToSize().Height
                     rt.Size = sz
-                    g.DrawString(Me.EmptyMsg, m_MsgFont, New LinearGradientBrush(rt, m_MsgColor, Color.White, LinearGradientMode.Vertical), l, t)
+                    Dim br As Brush = New LinearGradientBrush(rt, m_MsgColor, Color.White, LinearGradientMode.Vertical)
+                    g.DrawString(Me.EmptyMsg, m_MsgFont, br, l, t)
+                    br.Dispose()
                 Else
-                    g.DrawString(Me.EmptyMsg, m_MsgFont, New SolidBrush(m_MsgColor), l, t)
+                    Dim sb As Brush = New SolidBrush(m_MsgColor)
+                    g.DrawString(Me.EmptyMsg, m_MsgFont, sb, l, t)
+                    sb.Dispose()
                 End If
+                g.Dispose()
             Else
                 ' On the first erase with items present, the control invalidates once to wipe the
                 ' message. Clearing _b stops it from invalidating on every later erase.
