@@ -26,9 +26,11 @@ Public Class MRegistryTree
                 For Each strProduct In RegVendor.GetSubKeyNames
                     tnVendor.Nodes.Add(strProduct)
                 Next
+                RegVendor.Close()
                 '=============
             End If
         Next
+        RegKey.Close()
     End Sub
 
     Public Sub GetLocalMachineSoftware(ByVal tnParent As TreeNode, Optional ByVal DenySoftware As String = "")
@@ -46,9 +48,11 @@ Public Class MRegistryTree
                 For Each strProduct In RegVendor.GetSubKeyNames
                     tnVendor.Nodes.Add(strProduct)
                 Next
+                RegVendor.Close()
                 '=============
             End If
         Next
+        RegKey.Close()
     End Sub
 
     Private Sub tvRegistry_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvRegistry.AfterCheck
@@ -121,6 +125,7 @@ Public Class MRegistryTree
     ''' </summary>
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         LoadRegistry()
+        MyBase.OnLoad(e)
     End Sub
     Private Sub tvRegistry_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvRegistry.AfterSelect
     End Sub
