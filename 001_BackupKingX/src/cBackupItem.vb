@@ -518,16 +518,17 @@ TimeFinded:
         End If
     End Function
     Public Function SerializeMe(Optional ByVal Filename As String = "") As Boolean
-
+        Dim fsIn As FileStream
         Try
             If Filename.Length = 0 Then Filename = Me.Name & ".xml"
             Dim ItemWriter As New XmlSerializer(GetType(cBackupItem))
-            Dim fsIn As New FileStream(Filename, FileMode.Create)
+            fsIn = New FileStream(Filename, FileMode.Create)
             ItemWriter.Serialize(fsIn, Me)
-            fsIn.Close()
         Catch ex As Exception
             ShowCritical(MyResources.GetString("ResStr040") & _Name & "]! " & ex.Message, "")
             Return False
+        Finally
+            If fsIn IsNot Nothing Then fsIn.Close()
         End Try
         Return True
     End Function
