@@ -34,17 +34,17 @@ Module basSchedule
     ''' Odd positions are times and even positions days, as BuildSchedule writes them.
     ''' </summary>
     Public Sub LoadSchedule(ByVal schedule As String, ByVal lstDate As CheckedListBox, ByVal lstTime As ListBox)
-        Dim aa() As String = schedule.Split("|"c)
+        Dim fields() As String = schedule.Split("|"c)
         Dim i As Integer
         lstTime.Items.Clear()
         For i = 0 To lstDate.Items.Count - 1
             lstDate.SetItemChecked(i, False)
         Next
-        For i = 1 To aa.Length - 1 Step 2
-            If lstTime.Items.IndexOf(aa(i).Trim) = -1 Then lstTime.Items.Add(aa(i).Trim)
+        For i = 1 To fields.Length - 1 Step 2
+            If lstTime.Items.IndexOf(fields(i).Trim) = -1 Then lstTime.Items.Add(fields(i).Trim)
         Next
-        For i = 0 To aa.Length - 1 Step 2
-            lstDate.SetItemChecked(CInt(aa(i)), True)
+        For i = 0 To fields.Length - 1 Step 2
+            lstDate.SetItemChecked(CInt(fields(i)), True)
         Next
     End Sub
 

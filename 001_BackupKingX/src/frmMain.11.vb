@@ -281,13 +281,13 @@ Partial Public Class frmMain
             ' Schedule is split on "|". For daily items the odd positions hold "HH:mm" times. For
             ' the other type, positions come in pairs: day at even positions, time at the next
             ' one.
-            Dim cc() As String = r.Schedule.Split("|"c)
-            If cc(0) = eScheduleType.STDaily Then
+            Dim fields() As String = r.Schedule.Split("|"c)
+            If fields(0) = eScheduleType.STDaily Then
                 Dim i As Byte
-                For i = 1 To cc.Length - 1 Step 2
+                For i = 1 To fields.Length - 1 Step 2
                     ' Both the current and the next minute count as a match, which gives a
                     ' two-minute window per scheduled time.
-                    If cc(i) = Now.ToString("HH:mm") OrElse cc(i) = Now.AddMinutes(1).ToString("HH:mm") Then
+                    If fields(i) = Now.ToString("HH:mm") OrElse fields(i) = Now.AddMinutes(1).ToString("HH:mm") Then
                         sub_backup = True
                         Exit For
                     End If
@@ -301,7 +301,7 @@ Partial Public Class frmMain
                         ' Daily cycle length is (fields / 2 * 7) matching ticks. For example 3
                         ' fields give 10.5, and CInt rounds it to 10.
                         Dim daysPerCircle As Int16, circleCount As Integer
-                        daysPerCircle = CInt(cc.Length / 2 * 7)
+                        daysPerCircle = CInt(fields.Length / 2 * 7)
                         circleCount = r.FreqWeekCount \ daysPerCircle
                         ' FreqWeek + 1 is the cycle stride. For example FreqWeek = 1 with
                         ' daysPerCircle = 10 backs up for counts 0-9, skips 10-19, then backs up
@@ -311,10 +311,10 @@ Partial Public Class frmMain
                 End If
             Else
                 Dim i As Byte
-                For i = 0 To cc.Length - 1 Step 2
+                For i = 0 To fields.Length - 1 Step 2
                     ' Weekday returns 1 for Sunday, so stored day numbers start at 0 for Sunday.
-                    If cc(i) + 1 = Weekday(Now()) Then
-                        If cc(i + 1) = Now.ToString("HH:mm") OrElse cc(i + 1) = Now.AddMinutes(1).ToString("HH:mm") Then
+                    If fields(i) + 1 = Weekday(Now()) Then
+                        If fields(i + 1) = Now.ToString("HH:mm") OrElse fields(i + 1) = Now.AddMinutes(1).ToString("HH:mm") Then
                             sub_backup = True
                             Exit For
                         End If
@@ -328,7 +328,7 @@ Partial Public Class frmMain
                 Else
                     Dim daysPerCircle As Int16, circleCount As Integer
                     ' Cycle length is the number of day/time pairs. For example 6 fields give 3.
-                    daysPerCircle = CInt(cc.Length / 2)
+                    daysPerCircle = CInt(fields.Length / 2)
                     circleCount = r.FreqWeekCount \ daysPerCircle
                     If circleCount Mod (r.FreqWeek + 1) = 0 AndAlso sub_backup Then backup = True
                 End If

@@ -542,14 +542,14 @@ Partial Public Class frmNewItem
 				End If
 			Next
 			If sshedule.Length Then
-				Dim aa() As String = sshedule.Split("|")
+				Dim fields() As String = sshedule.Split("|")
 				Dim i As Integer
 				' Odd positions in the schedule string are times and even positions are day
 				' indexes. This is the reverse of how cmdOK_Click builds it.
-				For i = 1 To aa.Length - 1 Step 2
+				For i = 1 To fields.Length - 1 Step 2
 					' A time already in the list is not added twice.
-					If lstTime.Items.IndexOf(aa(i)) = -1 Then
-						lstTime.Items.Add(aa(i).Trim)
+					If lstTime.Items.IndexOf(fields(i)) = -1 Then
+						lstTime.Items.Add(fields(i).Trim)
 					End If
 				Next
 				
@@ -557,8 +557,8 @@ Partial Public Class frmNewItem
 				For i = 0 To lstDate.Items.Count - 1
 					lstDate.SetItemChecked(i, False)
 				Next
-				For i = 0 To aa.Length - 1 Step 2
-					lstDate.SetItemChecked(CInt(aa(i)), True)
+				For i = 0 To fields.Length - 1 Step 2
+					lstDate.SetItemChecked(CInt(fields(i)), True)
 				Next
 				
 			End If
