@@ -60,8 +60,7 @@ Public Class frmRegSoftware
             SW_WRI.Close()
             SW_BACKUP.WriteLine("Echo Congratulation! Backup Software Info successfully.")
             SW_BACKUP.Close()
-            ' 4 + 32 is MsgBoxStyle.YesNo plus MsgBoxStyle.Question.
-            If MsgBox(MyResources.GetString("frmRegSoftwareResStr002") & Environment.NewLine & MyResources.GetString("frmRegSoftwareResStr003") & Environment.NewLine & MyResources.GetString("frmRegSoftwareResStr004"), CType(4 + 32, MsgBoxStyle)) = MsgBoxResult.Yes Then
+            If MsgBox(MyResources.GetString("frmRegSoftwareResStr002") & Environment.NewLine & MyResources.GetString("frmRegSoftwareResStr003") & Environment.NewLine & MyResources.GetString("frmRegSoftwareResStr004"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 Process.Start("explorer.exe", Path.GetDirectoryName(strInfoFilePath))
             End If
         Catch ex As Exception
