@@ -355,7 +355,7 @@ Partial Public Class cBackupItem
             ' Schedule "7|t1|t2|..." means daily at each HH:mm. Otherwise it is pairs "d|HH:mm"
             ' with d from 0 to 6, and d + 1 is compared with Weekday, where Sunday is 1. For
             ' example, "1|08:30|5|18:00" means Monday 08:30 and Friday 18:00.
-            If CDbl(ItemSchedule(0)) = 7 Then
+            If CDbl(ItemSchedule(0)) = eScheduleType.STDaily Then
                 For i = 1 To ItemSchedule.Length - 1 Step 2
                     '同星期幾...時間
                     If ItemSchedule(i) = Now.ToString("HH:mm") Then
@@ -364,7 +364,7 @@ Partial Public Class cBackupItem
                 Next
                 If accessBakWeek Then
                     FreqWeekCount += 1
-                    If FreqWeek = 0 Then
+                    If FreqWeek = eFreqWeek.FQOnce Then
                         CanBack = True
                     Else
                         ' With one daily time Day is 7, so Fre counts whole weeks of matches. With
@@ -385,7 +385,7 @@ Partial Public Class cBackupItem
                     End If
                 Next
                 FreqWeekCount += 1
-                If FreqWeek = 0 Then
+                If FreqWeek = eFreqWeek.FQOnce Then
                     CanBack = True
                 Else
                     Day = CShort(ItemSchedule.Length / 2)
@@ -406,7 +406,7 @@ Partial Public Class cBackupItem
         Dim ItemSchedule() As String = Schedule.Split(CChar("|"))
         Dim BackTimeStr As String = "######"
         ''計算下次備份時間
-        If CDbl(ItemSchedule(0)) = 7 Then
+        If CDbl(ItemSchedule(0)) = eScheduleType.STDaily Then
             Try
                 Dim i As Object
                 For i = 1 To ItemSchedule.Length - 1 Step 2
@@ -417,9 +417,8 @@ Partial Public Class cBackupItem
                     End If
                 Next
                 Dim tempStr As String
-                ' Weekday 6 is Friday; only then are FreqWeek extra weeks added to the next daily
-                ' time.
-                If Weekday(Now) = 6 Then
+                ' Only on a Friday are FreqWeek extra weeks added to the next daily time.
+                If Weekday(Now) = FirstDayOfWeek.Friday Then
                     tempStr = Now.AddDays(1 + FreqWeek * 7)
                 Else
                     tempStr = Now.AddDays(1)

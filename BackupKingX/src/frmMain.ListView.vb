@@ -323,7 +323,7 @@ Partial Public Class frmMain
         ChildWindow.Left = Left + pDefault.Left
         ' The caption height is added only when the form has a border, so the child lines up with
         ' pDefault.
-        ChildWindow.Top = Top + pDefault.Top + IIf(Not (FormBorderStyle = 0), SystemInformation.CaptionHeight, 0)
+        ChildWindow.Top = Top + pDefault.Top + IIf(FormBorderStyle <> FormBorderStyle.None, SystemInformation.CaptionHeight, 0)
         AnimateWindow(ChildWindow.Handle.ToInt32, 1000, 131077)
         ChildWindow.ShowDialog(Me)
 

@@ -221,7 +221,7 @@ Partial Public Class frmMain
                 ' The main window is renamed first. FindWindow matches titles exactly, so the
                 ' search below for "Moto ButtonDetect" does not find the renamed window.
                 SetWindowText(MotoButtonProcess.MainWindowHandle.ToInt32, "Moto ButtonDetectP")
-                ShowWindow(MotoButtonProcess.MainWindowHandle.ToInt32, 0)
+                ShowWindow(MotoButtonProcess.MainWindowHandle.ToInt32, SW_HIDE)
 
                 i = 0
                 Do
@@ -231,7 +231,7 @@ Partial Public Class frmMain
 
                     i += 1
                 Loop Until FindWindow(Nothing, "Moto ButtonDetect") <> 0
-                ShowWindow(FindWindow(Nothing, "Moto ButtonDetect"), 0)
+                ShowWindow(FindWindow(Nothing, "Moto ButtonDetect"), SW_HIDE)
                 ' A hook or an exception both return silently. The message shows only when the exe
                 ' is missing or the hook call returns False.
                 If SetAPIHook(Me.Handle.ToInt32, MotoButtonProcess.Threads(0).Id) Then

@@ -71,16 +71,16 @@ Partial Public Class frmNewItem
     End Sub
 
     Private Sub cbActionType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbActionType.SelectedIndexChanged
-        ' The auto-adjust file controls appear only for the fourth action type, index 3.
-        txtAutoAdjustFile.Visible = cbActionType.SelectedIndex = 3
-        lblAutoAdjustFile.Visible = cbActionType.SelectedIndex = 3
-        chkAutoAdjustFileReserveOldCopy.Visible = cbActionType.SelectedIndex = 3
+        ' The auto-adjust file controls appear only for AutoAdjust.
+        txtAutoAdjustFile.Visible = cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust
+        lblAutoAdjustFile.Visible = cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust
+        chkAutoAdjustFileReserveOldCopy.Visible = cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust
         ' The picker's start path changes only when the source is an existing folder.
-        If cbActionType.SelectedIndex = 3 AndAlso Directory.Exists(txtSource.Text) Then txtAutoAdjustFile.InitialPath = txtSource.Text
+        If cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust AndAlso Directory.Exists(txtSource.Text) Then txtAutoAdjustFile.InitialPath = txtSource.Text
     End Sub
 
     Private Sub txtSource_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSource.TextChanged
-        If cbActionType.SelectedIndex = 3 AndAlso Directory.Exists(txtSource.Text) Then txtAutoAdjustFile.InitialPath = txtSource.Text
+        If cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust AndAlso Directory.Exists(txtSource.Text) Then txtAutoAdjustFile.InitialPath = txtSource.Text
     End Sub
 
     Private Sub cmdUseSourceName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUseSourceName.Click

@@ -13,11 +13,11 @@ Partial Public Class frmNewItem
 		
 		LoadItemToOCX()
 		
-		' The auto-adjust controls are shown only for action type 3.
-		txtAutoAdjustFile.Visible = cbActionType.SelectedIndex = 3
-		lblAutoAdjustFile.Visible = cbActionType.SelectedIndex = 3
-		chkAutoAdjustFileReserveOldCopy.Visible = cbActionType.SelectedIndex = 3
-		If cbActionType.SelectedIndex = 3 AndAlso IO.Directory.Exists(Me.txtSource.Text) Then
+		' The auto-adjust controls are shown only for AutoAdjust.
+		txtAutoAdjustFile.Visible = cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust
+		lblAutoAdjustFile.Visible = cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust
+		chkAutoAdjustFileReserveOldCopy.Visible = cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust
+		If cbActionType.SelectedIndex = cBackupItem.eActionType.AutoAdjust AndAlso IO.Directory.Exists(Me.txtSource.Text) Then
 			txtAutoAdjustFile.InitialPath = Me.txtSource.Text
 		End If
 		
@@ -341,9 +341,9 @@ Partial Public Class frmNewItem
 		Next
 		
 		Select Case cbActionType.SelectedIndex
-			Case 0, 1, 2
-			Case 3
-				' Action type 3 accepts only one source folder, and the auto-adjust file path must
+			Case cBackupItem.eActionType.Backup, cBackupItem.eActionType.Restore, cBackupItem.eActionType.Synchronize
+			Case cBackupItem.eActionType.AutoAdjust
+				' AutoAdjust accepts only one source folder, and the auto-adjust file path must
 				' contain the source path as text.
 				If txtSource.Text.IndexOf("|") <> -1 Then
 					ShowCritical(MyResources.GetString("frmNewItemResStr013"), "")
@@ -357,8 +357,8 @@ Partial Public Class frmNewItem
 				End If
 		End Select
 		
-		' Action types 1 and 2 without KeepPath accept only one source.
-		If chkKeepPath.Checked = False AndAlso (cbActionType.SelectedIndex = 1 OrElse cbActionType.SelectedIndex = 2) Then
+		' Restore and Synchronize without KeepPath accept only one source.
+		If chkKeepPath.Checked = False AndAlso (cbActionType.SelectedIndex = cBackupItem.eActionType.Restore OrElse cbActionType.SelectedIndex = cBackupItem.eActionType.Synchronize) Then
 			Dim tmp() As String = Me.txtSource.Text.Split("|")
 			If tmp.Length > 1 Then
 				ShowCritical(MyResources.GetString("frmNewItemResStr015"), "")
