@@ -371,7 +371,7 @@ Partial Public Class cBackupItem
                         ' FreqWeek = 1, matches 1 to 6 run, matches 7 to 13 are skipped, and
                         ' matches 14 to 20 run: alternate weeks.
                         Day = CShort(ItemSchedule.Length / 2 * 7)
-                        Fre = CInt(FreqWeekCount \ Day)
+                        Fre = FreqWeekCount \ Day
                         If Fre Mod (Me.FreqWeek + 1) = 0 Then
                             CanBack = True
                         End If
@@ -389,7 +389,7 @@ Partial Public Class cBackupItem
                     CanBack = True
                 Else
                     Day = CShort(ItemSchedule.Length / 2)
-                    Fre = CInt(FreqWeekCount \ Day)
+                    Fre = FreqWeekCount \ Day
                     If Fre Mod (Me.FreqWeek + 1) = 0 Then
                         CanBack = True
                     End If
@@ -466,8 +466,7 @@ TimeFinded:
             Try
                 fsIn = New FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.Read)
                 Dim ItemReader As New Xml.Serialization.XmlSerializer(GetType(cBackupItem))
-                Dim Item As cBackupItem = CType(ItemReader.Deserialize(fsIn), cBackupItem)
-                Return Item
+                Return CType(ItemReader.Deserialize(fsIn), cBackupItem)
             Catch ex As Exception
                 DeSerializeItem = Nothing
                 If MsgBox(MyResources.GetString("ResStr038") & Path.GetFileNameWithoutExtension(Filename) & MyResources.GetString("ResStr039"), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then

@@ -292,7 +292,6 @@ Public Class clsRecord
     End Sub
     Private Sub OcxStyle(ByVal obj As System.Windows.Forms.Control, ByVal IsLoad As Boolean, Optional ByVal RecordSize As Boolean = True)
         If IsLoad Then  '读取数据
-            Dim f As Font
             Dim strName As String
             Dim SinSize As Single
             Dim sta As FontStyle
@@ -302,8 +301,7 @@ Public Class clsRecord
             SinSize = CSng(GetSetting(Application.ProductName, "MotoOcxRecord-" & obj.FindForm().Name, obj.Name & "-FontSize", obj.Font.Size.ToString))
             ' FontStyle is stored as its integer flags. Bold with Italic is 1 Or 2, saved as "3".
             sta = CInt(GetSetting(Application.ProductName, "MotoOcxRecord-" & obj.FindForm().Name, obj.Name & "-FontStyle", CInt(obj.Font.Style).ToString))
-            f = New Font(strName, SinSize, sta)
-            obj.Font = f
+            obj.Font = New Font(strName, SinSize, sta)
 
             ' Colours are stored as signed ARGB integers. Opaque white is FFFFFFFF in hex, saved
             ' as "-1".

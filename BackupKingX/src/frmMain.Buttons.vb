@@ -87,8 +87,7 @@ Partial Public Class frmMain
 				ChildWindow.Left = Me.Left + Me.pDefault.Left
 				ChildWindow.Top = Me.Top + Me.pDefault.Top + IIf(Me.FormBorderStyle <> FormBorderStyle.None, SystemInformation.CaptionHeight, 0)
 
-				Dim nHandle As IntPtr = ChildWindow.Handle
-				AnimateWindow(nHandle.ToInt32, 1000, 131077)
+				AnimateWindow(ChildWindow.Handle.ToInt32, 1000, 131077)
 				ChildWindow.ShowDialog(Me)
 
 				' An item left unchanged ends the whole loop, so the remaining selected items are

@@ -205,7 +205,6 @@ Partial Public Class frmMain
 
     Private Sub mnuPauseAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPauseAction.Click, cmnuPauseAction.Click
         Dim aBI As cBackupItem
-        Dim newVal As Boolean
         Dim itm As ListViewItem
 
         Dim col As System.Collections.IList = CType(IIf(mnuUseCheckBox.Checked, lvMain.CheckedItems, lvMain.SelectedItems), System.Collections.IList)
@@ -219,8 +218,7 @@ Partial Public Class frmMain
                     ' The popup sets this text to ResStr021 when no selected job is paused.
                     ' Clicking it then pauses, and any other text resumes. Only running jobs are
                     ' touched.
-                    newVal = (DirectCast(sender, MenuItem).Text = MyResources.GetString("ResStr021"))
-                    aBI.PauseAction = newVal
+                    aBI.PauseAction = (DirectCast(sender, MenuItem).Text = MyResources.GetString("ResStr021"))
                 End If
             End If
         Next
@@ -584,11 +582,9 @@ Partial Public Class frmMain
             End If
 
         ElseIf m.Msg = WM_ButtonDetect Then
-            Dim allId As String = GetSetting(Application.ProductName, "UsbDisk", "AllId", "")
-
             ' AllId is '|'-separated, and element 0 is skipped. For example, "a|3|7" flags the
             ' jobs with Id 3 and 7.
-            aStr = allId.Split("|"c)
+            aStr = GetSetting(Application.ProductName, "UsbDisk", "AllId", "").Split("|"c)
 
             For Each aBI In cBackupItem.BackupCollecion
                 For i As Integer = 1 To aStr.Length - 1

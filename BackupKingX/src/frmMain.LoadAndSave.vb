@@ -193,8 +193,7 @@ Partial Public Class frmMain
             Dim sT As Date = Now
             ' Sleeping 100 ms after each kill lets the process list update before the next check.
             While Process.GetProcessesByName("MotoButton").Length
-                Dim sp As TimeSpan = Now.Subtract(sT)
-                If sp.Seconds <= 3 Then
+                If Now.Subtract(sT).Seconds <= 3 Then
                     Process.GetProcessesByName("MotoButton")(0).Kill()
 
                     Thread.Sleep(100)
@@ -582,8 +581,7 @@ Partial Public Class frmMain
 #End Region
 
     Private Sub mnuQuickNewItemWizard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuickNewItemWizard.Click
-        Dim i As cBackupItem = New cBackupItem
-        Dim frmWizard As frmWizard = New frmWizard(i)
+        Dim frmWizard As frmWizard = New frmWizard(New cBackupItem)
         frmWizard.Show()
     End Sub
 

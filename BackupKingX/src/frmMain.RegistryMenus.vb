@@ -46,7 +46,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuImportSomeFolderRegistry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImportSomeFolderRegistry.Click
-        Dim strFolder As String, strF As String, saa() As String
+        Dim strFolder As String, strF As String
 
         strFolder = SelectFolder(MyResources.GetString("frmMainResStr021"), Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "", False, True, clsFBD.eRootFolder.Desktop, clsFBD.eBrowseType.Folders)
         If Not Directory.Exists(strFolder) Then Return
@@ -54,8 +54,7 @@ Partial Public Class frmMain
 
         ' Only .reg files directly in the folder are imported. Each regedit is started without
         ' waiting, so several imports can run at once.
-        saa = Directory.GetFiles(strFolder, "*.reg")
-        For Each strF In saa
+        For Each strF In Directory.GetFiles(strFolder, "*.reg")
             Shell("regedit /s """ & strF & """", AppWinStyle.MinimizedFocus, False)
         Next
         ShowInformation(MyResources.GetString("frmMainResStr023"), "")
@@ -140,14 +139,12 @@ Partial Public Class frmMain
 
     Private Sub mnuNewRegItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewRegItem.Click
         Dim r As cRegBackupItem = NewRegItem()
-        Dim result As DialogResult
         If g_frmNewRegItem Is Nothing Then
             g_frmNewRegItem = New frmNewRegItem(r)
         Else
             g_frmNewRegItem.SetNewRBI(r)
         End If
-        result = g_frmNewRegItem.ShowDialog(Me)
-        If result = DialogResult.Cancel Then Return '返回进行其他操作，比如继续添加注册表key
+        If g_frmNewRegItem.ShowDialog(Me) = DialogResult.Cancel Then Return '返回进行其他操作，比如继续添加注册表key
         Me.AddRegItemToMenu(r)
     End Sub
 

@@ -359,8 +359,7 @@ Partial Public Class frmNewItem
 		
 		' Restore and Synchronize without KeepPath accept only one source.
 		If chkKeepPath.Checked = False AndAlso (cbActionType.SelectedIndex = cBackupItem.eActionType.Restore OrElse cbActionType.SelectedIndex = cBackupItem.eActionType.Synchronize) Then
-			Dim tmp() As String = Me.txtSource.Text.Split("|")
-			If tmp.Length > 1 Then
+			If Me.txtSource.Text.Split("|").Length > 1 Then
 				ShowCritical(MyResources.GetString("frmNewItemResStr015"), "")
 				Exit Sub
 			End If

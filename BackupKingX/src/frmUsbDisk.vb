@@ -18,7 +18,6 @@ Public Class frmUsbDisk
 #End Region
 
 	Private Sub frmDisk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-		Dim sAllId As String
 		Dim sBackupItemId() As String
 		Dim oBackupItem As cBackupItem
 		Dim i As Integer
@@ -26,8 +25,7 @@ Public Class frmUsbDisk
 		' The saved value has the form "|id|id", with a separator before every id, so element 0 of
 		' the split is always empty and the loop below starts at 1. An empty setting leaves every
 		' job in the available list.
-		sAllId = GetSetting(Application.ProductName, "UsbDisk", "AllId", "")
-		sBackupItemId = sAllId.Split("|"c)
+		sBackupItemId = GetSetting(Application.ProductName, "UsbDisk", "AllId", "").Split("|"c)
 		For Each oBackupItem In cBackupItem.BackupCollecion
 			For i = 1 To sBackupItemId.Length - 1
 				' Jobs are matched by Id here but by Name when saving in cmdOK_Click.

@@ -108,7 +108,6 @@ Public Class MListViewEx
         Dim g As Graphics
         Dim pt As System.Drawing.Point
         Dim sz As System.Drawing.Size
-        Dim szf As System.Drawing.SizeF
 
         ' The base handler runs first, so the default background erase happens before the text is
         ' drawn on top of it.
@@ -132,8 +131,7 @@ Public Class MListViewEx
                     rt.Location = pt
                     sz = New System.Drawing.Size()
                     sz.Width = g.MeasureString(Me.EmptyMsg, m_MsgFont).ToSize.Width
-                    szf = g.MeasureString(Me.EmptyMsg, m_MsgFont)
-                    sz.Height = szf.ToSize().Height
+                    sz.Height = g.MeasureString(Me.EmptyMsg, m_MsgFont).ToSize().Height
                     rt.Size = sz
                     Dim br As Brush = New LinearGradientBrush(rt, m_MsgColor, Color.White, LinearGradientMode.Vertical)
                     g.DrawString(Me.EmptyMsg, m_MsgFont, br, l, t)
