@@ -479,19 +479,19 @@ TimeFinded:
         End If
     End Function
     Public Shared Function SerializeItem(ByVal Item As cBackupItem, Optional ByVal Filename As String = "") As Boolean
-        Dim fsIn As FileStream
+        Dim fsOut As FileStream
         Try
             ' The default name is relative to the current directory. FileMode.Create overwrites an
             ' existing file.
             If Filename.Length = 0 Then Filename = Item.Name & ".xml"
             Dim ItemWriter As XmlSerializer = New XmlSerializer(GetType(cBackupItem))
-            fsIn = New FileStream(Filename, FileMode.Create)
-            ItemWriter.Serialize(fsIn, Item)
+            fsOut = New FileStream(Filename, FileMode.Create)
+            ItemWriter.Serialize(fsOut, Item)
         Catch ex As Exception
             ShowCritical(MyResources.GetString("ResStr040") & Item.Name & "]! " & ex.Message, "")
             Return False
         Finally
-            If fsIn IsNot Nothing Then fsIn.Close()
+            If fsOut IsNot Nothing Then fsOut.Close()
         End Try
         Return True
     End Function
@@ -516,17 +516,17 @@ TimeFinded:
         End If
     End Function
     Public Function SerializeMe(Optional ByVal Filename As String = "") As Boolean
-        Dim fsIn As FileStream
+        Dim fsOut As FileStream
         Try
             If Filename.Length = 0 Then Filename = Me.Name & ".xml"
             Dim ItemWriter As New XmlSerializer(GetType(cBackupItem))
-            fsIn = New FileStream(Filename, FileMode.Create)
-            ItemWriter.Serialize(fsIn, Me)
+            fsOut = New FileStream(Filename, FileMode.Create)
+            ItemWriter.Serialize(fsOut, Me)
         Catch ex As Exception
             ShowCritical(MyResources.GetString("ResStr040") & _Name & "]! " & ex.Message, "")
             Return False
         Finally
-            If fsIn IsNot Nothing Then fsIn.Close()
+            If fsOut IsNot Nothing Then fsOut.Close()
         End Try
         Return True
     End Function
@@ -1337,19 +1337,19 @@ Exclude:
     End Sub
     ''' <summary>
     ''' Appends to the end of the box and colors the appended text. Nothing is written or kept when
-    ''' the box is Nothing or hidden. tmpInt is Static, so one copy is shared by every item and
+    ''' the box is Nothing or hidden. appendStart is Static, so one copy is shared by every item and
     ''' every caller.
     ''' </summary>
     Shared Sub PrintTortbLog(ByVal MyStr As String, ByVal TextForeColor As eRtbLogColor, ByVal rtbLogDestination As RichTextBox)
-        Static tmpInt As Integer
+        Static appendStart As Integer
         If rtbLogDestination Is Nothing = False AndAlso rtbLogDestination.Visible Then
             ' Coloring starts at the caret position saved before the append. It lands on the new
             ' text only because every call ends with the caret at the end. A user click or a Clear
             ' between calls moves that start point.
-            tmpInt = rtbLogDestination.SelectionStart ''訊息
+            appendStart = rtbLogDestination.SelectionStart ''訊息
             rtbLogDestination.SelectionStart = rtbLogDestination.TextLength '寫入文字，計算修正"[ 09.20.2005 ]"
             rtbLogDestination.SelectedText &= MyStr
-            rtbLogDestination.SelectionStart = tmpInt
+            rtbLogDestination.SelectionStart = appendStart
             rtbLogDestination.SelectionLength = MyStr.Length
             Select Case TextForeColor
                 Case eRtbLogColor.AlertColor : rtbLogDestination.SelectionColor = AlertColor
@@ -1444,9 +1444,9 @@ Exclude:
                     If Not .g_LogMaxLength = 0 AndAlso inf.Exists AndAlso inf.Length > .g_LogMaxLength * 1024 Then
                         inf.Delete()
                     End If
-                    Dim tmp As New StreamWriter(LogFile, True, System.Text.Encoding.Default)
-                    tmp.WriteLine(Me.LogString.ToString)
-                    tmp.Close()
+                    Dim logWriter As New StreamWriter(LogFile, True, System.Text.Encoding.Default)
+                    logWriter.WriteLine(Me.LogString.ToString)
+                    logWriter.Close()
                 End If
             End With
             ' Kept so the next run's log builder starts at this length.

@@ -47,7 +47,7 @@ Partial Public Class frmMain
     ''' both. Items with no tag are skipped.
     ''' </summary>
     Private Sub LvMainItemSelectedChanged(ByVal lviCollection As System.Collections.IList)
-        Dim bit As Boolean
+        Dim anyBackingUp As Boolean
         Dim bi As cBackupItem
         If lviCollection.Count = 0 Then
             tbbDeleteItem.Enabled = False
@@ -57,12 +57,12 @@ Partial Public Class frmMain
             For Each lviH In lviCollection
                 bi = lviH.Tag
                 If Not (bi Is Nothing) Then
-                    bit = bit Or bi.IsBackuping
+                    anyBackingUp = anyBackingUp Or bi.IsBackuping
                 End If
             Next
-            tbbDeleteItem.Enabled = Not bit
-            tbbCloneItem.Enabled = Not bit
-            If Not bit Then
+            tbbDeleteItem.Enabled = Not anyBackingUp
+            tbbCloneItem.Enabled = Not anyBackingUp
+            If Not anyBackingUp Then
                 Me.SetMsg("[" & CType(lviCollection(0).Tag, cBackupItem).Name & "]--" & CType(lviCollection(0).Tag, cBackupItem).Source & "  " & Now())
             End If
 
@@ -97,18 +97,18 @@ Partial Public Class frmMain
             tbbDeleteItem.Enabled = False
             tbbCloneItem.Enabled = False
         Else
-            Dim bit As Boolean
+            Dim anyBackingUp As Boolean
             ' The item being checked is not in the old set yet, but the test above has already
             ' rejected it if it is backing up.
             For Each lviK As ListViewItem In lvMain.CheckedItems
                 bi = lviK.Tag
                 If Not (bi Is Nothing) Then
-                    bit = bit Or bi.IsBackuping
+                    anyBackingUp = anyBackingUp Or bi.IsBackuping
                 End If
             Next
-            tbbDeleteItem.Enabled = Not bit
-            tbbCloneItem.Enabled = Not bit
-            If Not bit Then
+            tbbDeleteItem.Enabled = Not anyBackingUp
+            tbbCloneItem.Enabled = Not anyBackingUp
+            If Not anyBackingUp Then
                 bi = CType(lvMain.Items.Item(e.Index).Tag, cBackupItem)
                 Me.SetMsg("[" & bi.Name & "]--" & bi.Source & "  " & Now())
             End If
@@ -390,7 +390,7 @@ Partial Public Class frmMain
     End Sub
 
     Friend Sub ChangePage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdLanguage.Click, cmdMailBackup.Click, cmdDefault.Click
-        Dim bln As Boolean
+        Dim backToDefault As Boolean
         If sender Is cmdDefault Then
 
             ' Radio view refills the list from aListViewItem. The other view re-clicks each view
@@ -414,8 +414,8 @@ Partial Public Class frmMain
 
         If Not NowPage Is Nothing AndAlso Not NowPage Is pDefault Then
             ' ButtonArray and PageArray are matched by index, so clicking the button of the page
-            ' already shown sets bln and returns to pDefault.
-            bln = CType(sender, Button) Is CType(ButtonArray(PageArray.IndexOf(NowPage)), Button)
+            ' already shown sets backToDefault and returns to pDefault.
+            backToDefault = CType(sender, Button) Is CType(ButtonArray(PageArray.IndexOf(NowPage)), Button)
             With CType(ButtonArray(PageArray.IndexOf(NowPage)), Button)
                 ' The image resource is named from the button name without its three-letter
                 ' prefix: cmdMailBackup loads "<ProductName>.MailBackup.gif", and the pressed look
@@ -425,7 +425,7 @@ Partial Public Class frmMain
             End With
         End If
 
-        If bln Then
+        If backToDefault Then
             Dim c As Control
             For Each c In Me.Controls
                 If TypeOf (c) Is Panel Then c.Visible = False

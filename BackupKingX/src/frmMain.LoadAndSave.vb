@@ -594,22 +594,22 @@ Partial Public Class frmMain
             cmdCreate_Click(Nothing, Nothing)
         Else
 
-            Dim i As cBackupItem = New cBackupItem
+            Dim newItem As cBackupItem = New cBackupItem
             If g_frmNewItem Is Nothing Then
-                g_frmNewItem = New frmNewItem(i)
+                g_frmNewItem = New frmNewItem(newItem)
             Else
-                g_frmNewItem.SetNewBI(i)
+                g_frmNewItem.SetNewBI(newItem)
             End If
             g_frmNewItem.ShowDialog(Me)
 
-            If i.Name = "" Then
+            If newItem.Name = "" Then
                 Return
             End If
 
-            AddBackupItemToLvMain(i)
-            cBackupItem.BackupCollecion.Add(i)
+            AddBackupItemToLvMain(newItem)
+            cBackupItem.BackupCollecion.Add(newItem)
             If mnuSaveDataInTime.Checked Then
-                i.SerializeMe(Path.Combine(g_BackupItemFolder, i.Name & ".xml"))
+                newItem.SerializeMe(Path.Combine(g_BackupItemFolder, newItem.Name & ".xml"))
             End If
         End If
     End Sub

@@ -13,7 +13,7 @@ Public Class MListViewEx
     ''' True while the empty message may be on screen. Resize and the first erase after items arrive
     ''' use it to repaint.
     ''' </summary>
-    Private _b As Boolean = True
+    Private m_EmptyMsgShown As Boolean = True
     Private m_EmptyMsg As String = "There are no backup items."
     Private m_MsgColor As Color = SystemColors.ControlText
     ''' <summary>
@@ -59,7 +59,7 @@ Public Class MListViewEx
     ''' Invalidates on resize so the message is centred again for the new size.
     ''' </summary>
     Private Sub ListView_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
-        If _b Then
+        If m_EmptyMsgShown Then
             Invalidate()
         End If
     End Sub
@@ -116,7 +116,7 @@ Public Class MListViewEx
         If m.Msg = 20 Then 'WM_ERASEBKGND
             If Me.Items.Count = 0 Then
                 '=== Initialize stuff ===
-                _b = True
+                m_EmptyMsgShown = True
                 g = Me.CreateGraphics
                 Dim rt As New Rectangle
                 Dim l, t As Integer
@@ -144,10 +144,10 @@ Public Class MListViewEx
                 g.Dispose()
             Else
                 ' On the first erase with items present, the control invalidates once to wipe the
-                ' message. Clearing _b stops it from invalidating on every later erase.
-                If _b Then
+                ' message. Clearing m_EmptyMsgShown stops it from invalidating on every later erase.
+                If m_EmptyMsgShown Then
                     Invalidate()
-                    _b = False
+                    m_EmptyMsgShown = False
                 End If
             End If
         End If

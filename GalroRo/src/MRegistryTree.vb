@@ -92,7 +92,7 @@ Public Class MRegistryTree
         Dim sb As New Text.StringBuilder
 
         For I = 0 To tvRegistry.Nodes.Count - 1
-            PrintFile(tvRegistry.Nodes(I), sb, SpliterChar, IncludeCheckedSubDir)
+            AppendCheckedPaths(tvRegistry.Nodes(I), sb, SpliterChar, IncludeCheckedSubDir)
         Next
 
         If sb.Length Then
@@ -102,7 +102,7 @@ Public Class MRegistryTree
             Return sb.ToString.Substring(1)
         End If
     End Function
-    Private Sub PrintFile(ByVal TN As TreeNode, ByRef sb As Text.StringBuilder, Optional ByRef SpliterChar As String = "|", Optional ByVal IncludeCheckedSubDir As Boolean = False)
+    Private Sub AppendCheckedPaths(ByVal TN As TreeNode, ByRef sb As Text.StringBuilder, Optional ByRef SpliterChar As String = "|", Optional ByVal IncludeCheckedSubDir As Boolean = False)
         Dim Node As TreeNode
         ' A ticked node is written out, and its children are skipped unless IncludeCheckedSubDir
         ' is set. An unticked node is always searched for ticked descendants.
@@ -112,11 +112,11 @@ Public Class MRegistryTree
                 Exit Sub
             End If
             For Each Node In TN.Nodes
-                PrintFile(Node, sb, SpliterChar, IncludeCheckedSubDir)
+                AppendCheckedPaths(Node, sb, SpliterChar, IncludeCheckedSubDir)
             Next
         Else
             For Each Node In TN.Nodes
-                PrintFile(Node, sb, SpliterChar, IncludeCheckedSubDir)
+                AppendCheckedPaths(Node, sb, SpliterChar, IncludeCheckedSubDir)
             Next
         End If
     End Sub

@@ -490,16 +490,16 @@ Public Class MTriStateFolder
         Dim GetCheckedPath_Result As String
         Dim sb As New StringBuilder()
         For index As Integer = 0 To Me.Nodes.Count - 1
-            PrintFile(Me.Nodes(index), sb, SpliterChar, IncludeCheckedSubDir)
+            AppendCheckedPaths(Me.Nodes(index), sb, SpliterChar, IncludeCheckedSubDir)
         Next
-        ' Substring(1) drops the leading separator that PrintFile puts before each path. When
+        ' Substring(1) drops the leading separator that AppendCheckedPaths puts before each path. When
         ' nothing is checked, the function returns Nothing.
         If sb.Length Then Return IIf(ShowComputer, sb.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.Nodes(0).Text & Me.PathSeparator, "").Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString.Substring(1), sb.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString.Substring(1))
         Return GetCheckedPath_Result
     End Function
 
 
-    Private Sub PrintFile(ByVal TN As TreeNode, ByRef sb As StringBuilder, Optional ByRef SpliterChar As String = "|", Optional ByRef IncludeCheckedSubDir As Boolean = False)
+    Private Sub AppendCheckedPaths(ByVal TN As TreeNode, ByRef sb As StringBuilder, Optional ByRef SpliterChar As String = "|", Optional ByRef IncludeCheckedSubDir As Boolean = False)
         Dim bState As eCheckBoxState = Me.GetTreeNodeState(TN)
         ' A checked node adds its own path. Its descendants are added only when
         ' IncludeCheckedSubDir is set. Unchecked subtrees are skipped entirely.
@@ -507,12 +507,12 @@ Public Class MTriStateFolder
             sb.Append(SpliterChar & TN.FullPath)
             If Not IncludeCheckedSubDir Then Exit Sub
             For cindex As Integer = 0 To TN.Nodes.Count - 1
-                PrintFile(TN.Nodes(cindex), sb, SpliterChar, IncludeCheckedSubDir)
+                AppendCheckedPaths(TN.Nodes(cindex), sb, SpliterChar, IncludeCheckedSubDir)
             Next
 
         ElseIf bState = eCheckBoxState.Indeterminate OrElse bState = eCheckBoxState.None Then
             For cindex As Integer = 0 To TN.Nodes.Count - 1
-                PrintFile(TN.Nodes(cindex), sb, SpliterChar, IncludeCheckedSubDir)
+                AppendCheckedPaths(TN.Nodes(cindex), sb, SpliterChar, IncludeCheckedSubDir)
             Next
         End If
 
