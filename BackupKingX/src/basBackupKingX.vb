@@ -598,6 +598,15 @@ Module basBackupKingX
         Return Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream(name)
     End Function
 
+    ''' <summary>
+    ''' Gives a button the embedded picture of that name and disposes the picture it replaces.
+    ''' </summary>
+    Public Sub SetButtonImage(ByVal button As Control, ByVal name As String)
+        Dim oldImage As Image = button.BackgroundImage
+        button.BackgroundImage = Image.FromStream(GetEmbeddedResource(name))
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+    End Sub
+
     Public Sub MailToMe(ByVal subject As String, ByVal body As String)
         ShellExecute(0, "open", "mailto:author@author-home.example?subject=" & Uri.EscapeDataString(subject) & "&body=" & Uri.EscapeDataString(body), Nothing, Nothing, 5)
     End Sub

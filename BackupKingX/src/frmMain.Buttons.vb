@@ -185,18 +185,14 @@ Partial Public Class frmMain
 	Private Sub Button_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim oB As Button = sender
 		If Not oB.Tag Is Nothing Then Exit Sub
-		Dim oOldImage As Image = oB.BackgroundImage
-		oB.BackgroundImage = Image.FromStream(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream(Application.ProductName & "." & oB.Name.Substring(3) & "M.gif"))
-		If Not oOldImage Is Nothing Then oOldImage.Dispose()
+		SetButtonImage(oB, Application.ProductName & "." & oB.Name.Substring(3) & "M.gif")
 	End Sub
 
 	Private Sub Button_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim oB As Button = sender
 		' On leaving, the button gets the pressed image ("D") if Tag is set, otherwise the plain
 		' one.
-		Dim oOldImage As Image = oB.BackgroundImage
-		oB.BackgroundImage = Image.FromStream(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream(Application.ProductName & "." & oB.Name.Substring(3) & IIf(oB.Tag Is Nothing, "", "D") & ".gif"))
-		If Not oOldImage Is Nothing Then oOldImage.Dispose()
+		SetButtonImage(oB, Application.ProductName & "." & oB.Name.Substring(3) & IIf(oB.Tag Is Nothing, "", "D") & ".gif")
 	End Sub
 
 	''' <summary>

@@ -99,16 +99,12 @@ Partial Public Class frmNewItem
         If X.Tag IsNot Nothing Then Exit Sub
         ' The image resource name is the product name, a dot, the button name without its first
         ' three characters, then "M.gif", so cmdNormal loads "NormalM.gif".
-        Dim OldImage As Image = X.BackgroundImage
-        X.BackgroundImage = Image.FromStream(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(Application.ProductName & "." & X.Name.Substring(3) & "M.gif"))
-        If OldImage IsNot Nothing Then OldImage.Dispose()
+        SetButtonImage(X, Application.ProductName & "." & X.Name.Substring(3) & "M.gif")
     End Sub
 
     Private Sub Button_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim X As Button = sender
-        Dim OldImage As Image = X.BackgroundImage
-        X.BackgroundImage = Image.FromStream(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(Application.ProductName & "." & X.Name.Substring(3) & IIf(X.Tag Is Nothing, "", "D") & ".gif"))
-        If OldImage IsNot Nothing Then OldImage.Dispose()
+        SetButtonImage(X, Application.ProductName & "." & X.Name.Substring(3) & IIf(X.Tag Is Nothing, "", "D") & ".gif")
     End Sub
 
     Private Sub ChangePage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdNormal.Click, cmdAdvanced.Click, cmdFileFormat.Click, cmdAdvancedDeny.Click, cmdNewSchedule.Click

@@ -128,25 +128,13 @@ NextItem:
 		' Every button on the form gets this handler, so each needs an embedded resource named
 		' after its Name minus the first three characters, plus "M.gif". For example, cmdOK needs
 		' "OKM.gif".
-		Dim oOldImage As System.Drawing.Image = oButton.BackgroundImage
-		oButton.BackgroundImage = LoadButtonImage(Application.ProductName & "." & oButton.Name.Substring(3) & "M.gif")
-		If Not oOldImage Is Nothing Then oOldImage.Dispose()
+		SetButtonImage(oButton, Application.ProductName & "." & oButton.Name.Substring(3) & "M.gif")
 	End Sub
-
-	Private Shared Function LoadButtonImage(ByVal sName As String) As System.Drawing.Image
-		Using oStream As System.IO.Stream = System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream(sName)
-			Using oImage As System.Drawing.Image = System.Drawing.Image.FromStream(oStream)
-				Return New System.Drawing.Bitmap(oImage)
-			End Using
-		End Using
-	End Function
 
 	Private Sub Button_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim oButton As Windows.Forms.Button = CType(sender, Windows.Forms.Button)
 
-		Dim oOldImage As System.Drawing.Image = oButton.BackgroundImage
-		oButton.BackgroundImage = LoadButtonImage(Application.ProductName & "." & oButton.Name.Substring(3) & ".gif")
-		If Not oOldImage Is Nothing Then oOldImage.Dispose()
+		SetButtonImage(oButton, Application.ProductName & "." & oButton.Name.Substring(3) & ".gif")
 	End Sub
 
 	Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click

@@ -29,16 +29,12 @@ Partial Public Class frmWizard
     Private Sub Button_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim X As Button = sender
         If X.Tag IsNot Nothing Then Exit Sub
-        Dim OldImage As Image = X.BackgroundImage
-        X.BackgroundImage = Image.FromStream(GetEmbeddedResource(Application.ProductName & "." & X.Name.Substring(3) & "M.gif"))
-        If OldImage IsNot Nothing Then OldImage.Dispose()
+        SetButtonImage(X, Application.ProductName & "." & X.Name.Substring(3) & "M.gif")
     End Sub
 
     Private Sub Button_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim X As Button = sender
-        Dim OldImage As Image = X.BackgroundImage
-        X.BackgroundImage = Image.FromStream(GetEmbeddedResource(Application.ProductName & "." & X.Name.Substring(3) & IIf(X.Tag Is Nothing, "", "D") & ".gif"))
-        If OldImage IsNot Nothing Then OldImage.Dispose()
+        SetButtonImage(X, Application.ProductName & "." & X.Name.Substring(3) & IIf(X.Tag Is Nothing, "", "D") & ".gif")
     End Sub
 
 #Region "Pages"

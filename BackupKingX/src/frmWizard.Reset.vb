@@ -35,9 +35,7 @@ Partial Public Class frmWizard
 				Button.Tag = Nothing
 				' The picture's resource name drops the button name's first three characters:
 				' button "cmdBackup" loads ProductName & ".Backup.gif".
-				Dim oldImage As Image = Button.BackgroundImage
-				Button.BackgroundImage = Bitmap.FromStream(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(Application.ProductName & "." & Button.Name.Substring(3) & ".gif"))
-				If oldImage IsNot Nothing Then oldImage.Dispose()
+				SetButtonImage(Button, Application.ProductName & "." & Button.Name.Substring(3) & ".gif")
 
 			Next
 		End If
