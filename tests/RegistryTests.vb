@@ -128,6 +128,19 @@ Public Class RegistryTests
                 tick.Invoke(frm.tmrRegItem, New Object() {EventArgs.Empty})
                 Assert.Equal(runs, r.rtbLog.Text.Contains("Start Backup Registry[Cycles]"))
             Next
+            ' The header above the entries names no item: answering No to it backs up none.
+            r.rtbLog.Clear()
+            Using answer As New Timer
+                answer.Interval = 100
+                AddHandler answer.Tick, Sub()
+                                            For Each f As Form In New ArrayList(Application.OpenForms)
+                                                If f.Modal Then f.DialogResult = DialogResult.No
+                                            Next
+                                        End Sub
+                answer.Start()
+                frm.mnuRegItemStart.PerformClick()
+            End Using
+            Assert.Equal("", r.rtbLog.Text)
         Finally
             ExitMain()
         End Try

@@ -171,7 +171,9 @@ Partial Public Class frmMain
             ' names that contain dots still match.
             If r.Name = mnu.Text.Substring(mnu.Text.IndexOf(".") + 1) Then Exit For
         Next
-        If mnu Is Nothing Then Return
+        ' After a loop without a match r is the last item, or Nothing: such a caption, like the
+        ' header's, names no item.
+        If r Is Nothing OrElse r.Name <> mnu.Text.Substring(mnu.Text.IndexOf(".") + 1) Then Return
         ' GetKeyState sets the high bit while the key is down. Holding Shift while clicking backs
         ' up at once, without the dialog.
         If (GetKeyState(Keys.ShiftKey) And &HF0000000) <> 0 Then
