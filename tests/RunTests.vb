@@ -63,6 +63,12 @@ Public Class RunTests
             bi.KeepPath = True
             bi.BackupNow()
             Assert.Equal("sub", File.ReadAllText(Path.Combine(destination, source.Substring(3), "sub", "s.txt")))
+
+            ' A destination that has no drive is reported, and the run ends there.
+            bi.Destination = ""
+            bi.KeepPath = False
+            Click(AddressOf bi.BackupNow, DialogResult.OK)
+            Assert.False(File.Exists("new.txt"))
         Finally
             ExitMain()
         End Try

@@ -649,6 +649,7 @@ TempDone2:
 
             Catch ex As Exception
                 MsgBox("Source Or Destination Error: " & ex.Message)
+                GoTo TempDone4
             End Try
 
             ' Restore writes into the source paths, so they are not required to exist beforehand.
