@@ -181,6 +181,10 @@ Public Class RunTests
             bi.BackupNow()
             Assert.Equal(0, bi.FileCollection.Count)
             Assert.Equal(4, Directory.GetFiles(destination, "*", SearchOption.AllDirectories).Length)
+            ' A destination that ends in its separator, as a drive's root does, keeps it.
+            bi.Destination = destination & Path.DirectorySeparatorChar
+            bi.BackupNow()
+            Assert.Equal(destination & Path.DirectorySeparatorChar, bi.Destination)
         Finally
             ExitMain()
         End Try

@@ -1006,11 +1006,12 @@ EndFunction:
         Me.AllowPattern = Me.FormatAllow.Split(CChar("|"))
         Me.DenyPattern = Me.FormatDeny.Split(CChar("|"))
         Me.FileCollection = New Hashtable(SourceFileBuffer)
+        Dim TempDestination As String = Me._Destination
         If Me.KeepPath Then
             ' The separator added here lets HandleDestination strip the destination prefix
             ' cleanly. For example, with "E:\Bak\", the file "E:\Bak\Docs\a.txt" becomes
             ' "Docs\a.txt", which is then placed under the source drive root as "C:\Docs\a.txt".
-            ' It is removed again at EndFunction.
+            ' _Destination is put back at EndFunction.
             Me._Destination = IIf(Me._Destination.EndsWith(Path.DirectorySeparatorChar), Me._Destination, Me._Destination & Path.DirectorySeparatorChar) '計算修正 [ 11.18.2005 ]
             For Each SourceFolder As String In Me._Source.Split(CChar("|"))
                 If SourceFolder.Length = 0 Then Continue For
@@ -1089,8 +1090,8 @@ EndFunction:
         End If
 EndFunction:
         ' Reached on both normal completion and stop, so the separator added for the scan never
-        ' stays in _Destination.
-        Me._Destination = IIf(Me._Destination.EndsWith(Path.DirectorySeparatorChar), Me._Destination.Substring(0, Me._Destination.Length - 1), Me._Destination) '計算修正 [ 11.18.2005 ]
+        ' stays in _Destination, and one that the destination had, as a drive root has, stays.
+        Me._Destination = TempDestination '計算修正 [ 11.18.2005 ]
     End Sub
     ''' <summary>
     ''' Same decision table as GetNeedBackupFile, except that a destination that is newer, or has
