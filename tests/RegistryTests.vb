@@ -181,9 +181,34 @@ Public Class RegistryTests
             Dim item As cRegBackupItem = CType(cRegBackupItem.RegBackupCollecion(0), cRegBackupItem)
             Assert.Equal(checkedKey, item.Key)
             Assert.False(item.IsRegNewItem)
+
+            ' The vendor in both hives: each key has a file of its own, and the restore script imports both.
+            Using key As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\" & Vendor & "\Product")
+                key.SetValue("Name", "machine")
+            End Using
+            folder = Path.Combine(WorkDir, "BothHives")
+            Click(AddressOf frm.mnuSoftwareRegistryInfo.PerformClick, New Action(Of Form)(Sub(f)
+                                                                                              Dim dlg As frmRegSoftware = CType(f, frmRegSoftware)
+                                                                                              For Each root As TreeNode In CType(dlg.tvRegistry.Controls(0), TreeView).Nodes
+                                                                                                  For Each n As TreeNode In root.Nodes
+                                                                                                      n.Checked = String.Equals(n.Text, Vendor, StringComparison.OrdinalIgnoreCase)
+                                                                                                  Next
+                                                                                              Next
+                                                                                              dlg.txtDestination.Text = folder
+                                                                                              dlg.cmdStartCreate.PerformClick()
+                                                                                              dlg.Close()
+                                                                                          End Sub), DialogResult.No)
+            Dim restored As New List(Of String)
+            For Each line As String In File.ReadAllLines(Path.Combine(folder, "Restore_Software_Info.bat"))
+                If line.StartsWith("regedit.exe") Then restored.Add(Path.Combine(folder, line.Split(""""c)(1)))
+            Next
+            Assert.Equal(2, restored.Distinct().Count())
+            WaitFor(Function() File.Exists(restored(0)) AndAlso File.ReadAllText(restored(0)).Contains("before"))
+            WaitFor(Function() File.Exists(restored(1)) AndAlso File.ReadAllText(restored(1)).Contains("machine"))
         Finally
             ExitMain()
             Registry.CurrentUser.DeleteSubKeyTree("Software\" & Vendor, False)
+            Registry.LocalMachine.DeleteSubKeyTree("Software\" & Vendor, False)
         End Try
     End Sub
 

@@ -20,6 +20,7 @@ Public Class frmRegSoftware
         Try
             Dim strOneTimeKey As String
             Dim strInfoFilePath As String
+            Dim exportedFiles As New Collections.Generic.HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
             If Directory.Exists(txtDestination.Text) = False Then
                 Directory.CreateDirectory(txtDestination.Text)
                 If Directory.Exists(txtDestination.Text) = False Then
@@ -37,9 +38,10 @@ Public Class frmRegSoftware
             ' A key name containing "|" would be split into two paths here.
             For Each strOneTimeKey In tvRegistry.GetCheckedPath("|", False).Split(New Char() {"|"c})
                 ' The file is named after the last path segment, e.g.
-                ' "HKEY_CURRENT_USER\Software\Foo" gives "Foo.reg", so keys ending in the same
-                ' name share one file.
+                ' "HKEY_CURRENT_USER\Software\Foo" gives "Foo.reg". A later key ending in the same
+                ' name is named after its whole path, e.g. "HKEY_LOCAL_MACHINE_Software_Foo.reg".
                 strInfoFilePath = System.IO.Path.Combine(txtDestination.Text, strOneTimeKey.Substring(strOneTimeKey.LastIndexOf("\") + 1) & ".reg")
+                If Not exportedFiles.Add(strInfoFilePath) Then strInfoFilePath = System.IO.Path.Combine(txtDestination.Text, strOneTimeKey.Replace("\", "_") & ".reg")
                 If IO.File.Exists(strInfoFilePath) Then
                     If chkOverwrite.Checked Then
                         IO.File.Delete(strInfoFilePath)
