@@ -609,11 +609,11 @@ TimeFinded:
             Try
                 If DynamicSource Then
                     For Each Dst As String In Directory.GetLogicalDrives
-                        ' "A:\" is never probed. On a serial match the path's first character
-                        ' becomes the new drive letter. For example, "E:\Data" becomes "F:\Data"
-                        ' when the volume now mounts at F:.
+                        ' "A:\" is never probed. On a serial match the path's drive, in each of
+                        ' its sources, becomes the new one. For example, "E:\Data|E:\Edit" becomes
+                        ' "F:\Data|F:\Edit" when the volume now mounts at F:.
                         If Dst <> "A" & Path.VolumeSeparatorChar & Path.DirectorySeparatorChar AndAlso GetDriveID(Dst) = SourceVolume Then
-                            Source = _Source.Replace(_Source.Substring(0, 1), Dst.Substring(0, 1))
+                            Source = _Source.Replace(_Source.Substring(0, 1) & Path.VolumeSeparatorChar, Dst.Substring(0, 1) & Path.VolumeSeparatorChar)
                             GoTo TempDone1
                         End If
                     Next
@@ -626,7 +626,7 @@ TempDone1:
                 If DynamicDestination Then
                     For Each Dst As String In Directory.GetLogicalDrives
                         If Dst <> "A" & Path.VolumeSeparatorChar & Path.DirectorySeparatorChar AndAlso GetDriveID(Dst) = DestinationVolume Then
-                            Destination = _Destination.Replace(_Destination.Substring(0, 1), Dst.Substring(0, 1))
+                            Destination = _Destination.Replace(_Destination.Substring(0, 1) & Path.VolumeSeparatorChar, Dst.Substring(0, 1) & Path.VolumeSeparatorChar)
                             GoTo TempDone2
                         End If
                     Next
