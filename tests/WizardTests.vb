@@ -133,6 +133,16 @@ Public Class WizardTests
             item.BackupNow()
             Assert.Equal("a", File.ReadAllText(Path.Combine(destination, Path.GetFileName(a), "a.txt")))
             Assert.Equal("b", File.ReadAllText(Path.Combine(destination, Path.GetFileName(b), "b.txt")))
+
+            ' With no folder chosen before, a ticked folder's sub-folders come in ticked when it opens.
+            Dim parent As String = DriveFolder("s")
+            Directory.CreateDirectory(Path.Combine(parent, "child"))
+            Using tree As New frmSource
+                tree.Show()
+                Tick(tree.tvsource, parent)
+                tree.tvsource.SelectedNode.Expand()
+                Assert.Equal(GalroRo.MTriStateFolder.eCheckBoxState.Checked, tree.tvsource.GetTreeNodeState(tree.tvsource.SelectedNode.Nodes(0)))
+            End Using
         Finally
             ExitMain()
         End Try

@@ -389,8 +389,8 @@ Public Class MTriStateFolder
             HasSelectedFolder.ContainsKey(IIf(ShowComputer, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.Nodes(0).Text & Me.PathSeparator, "").Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString, AddTreeNode_Result.FullPath.Replace(Path.DirectorySeparatorChar & Me.PathSeparator, Path.DirectorySeparatorChar).Replace(Me.PathSeparator, Path.DirectorySeparatorChar).ToString)) Then
             SetTreeNodeState(AddTreeNode_Result, eCheckBoxState.Checked)
         Else
-            ' The state passed in survives only when HasSelectedFolder is set and no key matches.
-            ' When HasSelectedFolder is Nothing, the node ends Unchecked.
+            ' The state passed in survives when no key matches, or when HasSelectedFolder is
+            ' Nothing.
             If HasSelectedFolder IsNot Nothing Then
                 For Each s As String In HasSelectedFolder.Keys
                     Dim ss As String = s & System.IO.Path.DirectorySeparatorChar
@@ -404,7 +404,7 @@ Public Class MTriStateFolder
                     End If
                 Next
             Else
-                SetTreeNodeState(AddTreeNode_Result, eCheckBoxState.Unchecked)
+                SetTreeNodeState(AddTreeNode_Result, eCheckBoxState)
             End If
 
         End If
