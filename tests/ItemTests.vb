@@ -240,6 +240,10 @@ Public Class ItemTests
             Assert.Equal(2, bi.FreqWeek)
             Assert.StartsWith("1|", bi.Schedule)
             Assert.True(bi.DenyFolder.ContainsKey(Path.Combine(source, "skip")))
+            ' Listing the sub-folders passes over one that may not be read (here a link to one).
+            Process.Start("ln", "-s /proc/1/map_files """ & Path.Combine(source, "locked") & """").WaitForExit()
+            Raise(editor.lblDenyFolder, "OnClick", EventArgs.Empty)
+            Assert.Contains(Path.Combine(source, "skip"), editor.lstDenyFolder.Items.Cast(Of String)())
             editor.Close()
         Finally
             ExitMain()

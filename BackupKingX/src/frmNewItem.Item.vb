@@ -178,10 +178,14 @@ Partial Public Class frmNewItem
 	Private Sub GetSubFolder(ByVal FolderName As String)
 		
 		Application.DoEvents()
-		For Each tFolder As String In IO.Directory.GetDirectories(FolderName)
-			lstDenyFolder.Items.Add(tFolder)
-			Call GetSubFolder(tFolder)
-		Next
+		Try
+			For Each tFolder As String In IO.Directory.GetDirectories(FolderName)
+				lstDenyFolder.Items.Add(tFolder)
+				Call GetSubFolder(tFolder)
+			Next
+		Catch ex As UnauthorizedAccessException
+			' A folder that may not be read, such as a protected system folder, lists none.
+		End Try
 	End Sub
 	
 	Private Sub cmdAddGrandList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddGrandList.Click
