@@ -508,6 +508,7 @@ TimeFinded:
             Catch ex As Exception
                 DeSerializeMe = Nothing
                 If MsgBox(MyResources.GetString("ResStr038") & Path.GetFileNameWithoutExtension(Filename) & MyResources.GetString("ResStr039"), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                    If fsIn IsNot Nothing Then fsIn.Close() : fsIn = Nothing
                     File.Delete(Filename)
                 End If
             Finally
