@@ -37,6 +37,16 @@ Public Class OptionsTests
                                  dlg.cmdOK.PerformClick()
                              End Sub)
             Assert.Null(Registry.CurrentUser.OpenSubKey(run).GetValue("BackupKingX"))
+            ' An emptied log length is refused with a message, and the dialog stays open.
+            Dim stayed As Boolean
+            Click(AddressOf frm.mnuOptions.PerformClick, New Action(Of Form)(Sub(f)
+                                                                                 Dim dlg As frmOptions = CType(f, frmOptions)
+                                                                                 dlg.txtMaxLogLength.Text = ""
+                                                                                 dlg.cmdOK.PerformClick()
+                                                                                 stayed = dlg.Visible
+                                                                                 dlg.Close()
+                                                                             End Sub), DialogResult.OK)
+            Assert.True(stayed)
         Finally
             ExitMain()
         End Try

@@ -15,6 +15,11 @@ Partial Public Class frmOptions
             ShowCritical(MyResources.GetString("frmOptionsResStr001"), "")
             Exit Sub
         End If
+        ' Values that would not convert below are refused here, so none is skipped in silence.
+        If CDbl(txtCopies.Text) > 255 OrElse Not IsNumeric(txtMaxLogLength.Text) OrElse Not IsNumeric(txtRegDeadline.Text) Then
+            ShowCritical(MyResources.GetString("frmOptionsResStr006"), "")
+            Exit Sub
+        End If
         ' CreateDirectory does nothing for a folder that already exists, so existing folders pass
         ' unchanged.
         Directory.CreateDirectory(txtBackupItemFolder.Text)
@@ -43,8 +48,7 @@ Partial Public Class frmOptions
 
         With g_frmMain
             .g_Destination = txtDestination.Text
-            ' CByte accepts only 0 to 255; a value that fails to convert skips this assignment and
-            ' keeps the earlier copy count.
+            ' CByte accepts only 0 to 255, which the check above keeps to.
             .g_Copies = CByte(txtCopies.Text)
             .g_OverWrite = chkOverWrite.Checked
             .g_Enable = chkEnable.Checked
