@@ -266,6 +266,8 @@ Module basBackupKingX
             ' instance owns it. The handle is never closed, so the name stays reserved while this
             ' process runs.
             If CreateMailslot("\\.\mailslot\" & Application.ProductName, 0, 0, Nothing) = -1 Then
+                ' The running window is found by its saved caption, as for /RefreshSysIcon.
+                hWnd = FindWindow(vbNullString, GetSetting(Application.ProductName, "Temp", "MeCaption", "Temp"))
                 SetForegroundWindow(hWnd)
                 ' The stored Command value is cleared before this second instance exits.
                 SaveSetting(Application.ProductName, "Temp", "Command", "")
