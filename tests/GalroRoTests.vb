@@ -31,4 +31,22 @@ Public Class GalroRoTests
             Registry.CurrentUser.DeleteSubKeyTree("Software\" & vendor)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub PathBoxLoadsThePathSavedLast()
+        ' As a browse saves it (AutoSave), the next box of that name on that form shows it (AutoLoad).
+        Dim formName As String = "GalroRoTest" & Guid.NewGuid().ToString("N"), folder As String = IO.Path.GetTempPath()
+        For Each loaded As String In New String() {"", folder}
+            Using frm As New Form
+                frm.Name = formName
+                Dim box As New MFilePath
+                box.Name = "txtFolder"
+                frm.Controls.Add(box)
+                frm.Show()
+                Assert.Equal(loaded, box.FilePath)
+                box.FilePath = folder
+                box.SaveFilePath()
+            End Using
+        Next
+    End Sub
 End Class

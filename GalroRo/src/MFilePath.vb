@@ -378,6 +378,9 @@ Public Class MFilePath
     Private Sub FilePath_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set at Load, so every file browse uses this filter.
         OFD.Filter = "所有檔案(*.*)|*.*"
+        ' AutoLoad fills an empty box with the saved path; a path that the form has already put
+        ' in the box stays.
+        If m_AutoLoad AndAlso Me.txtFilePath.Text.Length = 0 Then LoadFilePath()
     End Sub
 
     Public Enum eFileOrFolder
